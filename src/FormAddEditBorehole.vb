@@ -114,7 +114,7 @@ Public Class FormAddEditBorehole
         If IsAddNew Then
             ' The duplicate check ignores case and surrounding spaces, and runs only when adding.
             For LocationCounter As Integer = 0 To ParentLocation.BoreholeCount - 1
-                If ParentLocation.Item(LocationCounter).Name.Trim.ToUpper = tbNameText.ToUpper Then
+                If ParentLocation.Borehole(LocationCounter).Name.Trim.ToUpper = tbNameText.ToUpper Then
                     MsgBox("Location " & ParentLocation.Name & " already has a borehole named " & tbNameText & "." & vbCrLf & _
                            "Please select a borehole name that is not already used.", MsgBoxStyle.OkOnly, _
                            "Duplicate Borehole Name")

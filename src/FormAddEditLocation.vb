@@ -97,7 +97,7 @@ Public Class FormAddEditLocation
             For x = 0 To GlobalVars.Locations.LocationCount - 1
                 ' Both sides are compared in upper case with the stored name trimmed, so "Lab 1"
                 ' and " LAB 1 " count as the same name. This check runs only when adding.
-                If GlobalVars.Locations.Item(x).Name.Trim.ToUpper = TempString.ToUpper Then
+                If GlobalVars.Locations.Location(x).Name.Trim.ToUpper = TempString.ToUpper Then
                     MsgBox("There is already a location named " & TempString & "." & vbCrLf & _
                            "Please select a location name that is not already used.", MsgBoxStyle.OkOnly, "Duplicate Location Name")
                     tbName.Focus()

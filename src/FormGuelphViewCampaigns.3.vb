@@ -1,9 +1,7 @@
 Partial Public Class FormGuelphViewCampaigns
     Inherits System.Windows.Forms.Form
 
-    Public isCreateDoubleMode As Boolean, isViewCampaignsMode As Boolean, isAllCampaigns As Boolean, _
-            isSingle1Loaded As Boolean, isSingle2Loaded As Boolean, _
-            KfsUnit1 As Integer, KfsUnit2 As Integer
+    Public isCreateDoubleMode As Boolean
 
     Private Sub CalculateDoubleResults()
         ' The checks run in order and only the first failure is reported. An empty label after
@@ -108,9 +106,9 @@ Partial Public Class FormGuelphViewCampaigns
         ' This appends and never clears the grid. It also leaves CurrentLocation and CurrentSite
         ' on the last site visited.
         For i As Integer = 0 To Locations.LocationCount - 1
-            CurrentLocation = Locations.Item(i)
+            CurrentLocation = Locations.Location(i)
             For j As Integer = 0 To CurrentLocation.BoreholeCount - 1
-                CurrentSite = CurrentLocation.Item(j)
+                CurrentSite = CurrentLocation.Borehole(j)
                 LoadCampaigns()
             Next
         Next
@@ -125,7 +123,7 @@ Partial Public Class FormGuelphViewCampaigns
         End If
         Dim SHCamp As clsCampaignSingle, DHCamp As clsCampaignDouble
         For i As Integer = 0 To CurrentSite.SHCampaignCount - 1
-            SHCamp = CurrentSite.Item(i)
+            SHCamp = CurrentSite.CampaignSingle(i)
             ' In view mode an unchecked filter box lets every single through. Outside view mode
             ' only steady-state, saved singles are listed, whatever the boxes show.
             If ((Not cbxFilterForSteadyState.Checked And isViewCampaignsMode) Or _
@@ -168,7 +166,7 @@ Partial Public Class FormGuelphViewCampaigns
             ' CampaignSingle5 here.
             If SelectedCampaignType = 5 Or isViewCampaignsMode Then '5cm -> Single 1 Campaign
                 If SelectedCampaignType > 1 Then
-                    CampaignSingle5 = CurrentSite.Item(CurrCampIdx)
+                    CampaignSingle5 = CurrentSite.CampaignSingle(CurrCampIdx)
                 Else
                     CampaignSingle5 = CampaignDouble.Single1
                 End If
@@ -199,7 +197,7 @@ Partial Public Class FormGuelphViewCampaigns
             ' loaded flags keep the other half across selections.
             If SelectedCampaignType = 10 Or (SelectedCampaignType = 1 And isViewCampaignsMode) Then '10cm -> Single 2 Campaign
                 If SelectedCampaignType = 10 Then
-                    CampaignSingle10 = CurrentSite.Item(CurrCampIdx)
+                    CampaignSingle10 = CurrentSite.CampaignSingle(CurrCampIdx)
                 Else
                     CampaignSingle10 = CampaignDouble.Single2
                 End If
@@ -270,7 +268,7 @@ Partial Public Class FormGuelphViewCampaigns
     Private Sub LoadLocationDropdown()
         cbLocation.Items.Clear()
         For i As Integer = 0 To Locations.LocationCount - 1
-            cbLocation.Items.Add(Locations.Item(i).Name)
+            cbLocation.Items.Add(Locations.Location(i).Name)
         Next
         ' If no item matches, nothing is selected.
         If LocationName.Length > 0 Then
@@ -289,7 +287,7 @@ Partial Public Class FormGuelphViewCampaigns
     Private Sub LoadSiteDropdown()
         cbBorehole.Items.Clear()
         For i As Integer = 0 To CurrentLocation.BoreholeCount - 1
-            cbBorehole.Items.Add(CurrentLocation.Item(i).Name)
+            cbBorehole.Items.Add(CurrentLocation.Borehole(i).Name)
         Next
         If SiteName.Length > 0 Then
             SiteName = SiteName.ToUpper()

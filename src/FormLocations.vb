@@ -171,7 +171,7 @@ Public Class FormLocations
         For i As Integer = 0 To CurrentSite.SHCampaignCount - 1
             ' SINGLE HEAD READINGS ARE LISTED BEFORE DOUBLE HEAD ONES. INDEX 0 IS THEREFORE THE
             ' FIRST SINGLE HEAD READING WHENEVER ONE EXISTS.
-            cbCampaigns.Items.Add("Single " & CurrentSite.Campaign(i).ReadDate & " " & CurrentSite.Campaign(i).ReadTime)
+            cbCampaigns.Items.Add("Single " & CurrentSite.CampaignSingle(i).ReadDate & " " & CurrentSite.CampaignSingle(i).ReadTime)
         Next
         'LIST DOUBLE HEADS DATES AND TIMES
         For i As Integer = 0 To CurrentSite.DHCampaignCount - 1

@@ -77,6 +77,25 @@ Public Class GlobalVars
         ' Empty or unrecognised names end here as psi.
         Return "psi"
     End Function
+    Public Shared Function NumTempUnits() As Integer
+        ' Must equal the highest index TemperatureUnits accepts.
+        Return 3
+    End Function
+
+    Public Shared Function TemperatureUnits(ByVal index As Integer) As String
+        ' Indexes run 1 to 3; 0 or any other value gives an empty string.
+        If index = 1 Then Return "Celsius"
+        If index = 2 Then Return "Fahrenheit"
+        If index = 3 Then Return "Kelvin"
+        Return ""
+    End Function
+    Public Shared Function GetTempUnitName(ByVal unitName As String) As String
+        'This function returns a temperature unit name; an unrecognised name gives Celsius.
+        unitName = unitName.Trim.ToLower
+        If unitName.StartsWith("f") Then Return "Fahrenheit"
+        If unitName.StartsWith("k") Then Return "Kelvin"
+        Return "Celsius"
+    End Function
     Public Shared Function ConvertKsat(ByVal KsatValue As Double, ByVal UnitLength As Integer, ByVal UnitTime As Integer) As Double
         'this function will convert a ksat value into its base units (inches/min, cm/min, m/day)
         Dim convertTime As Double = 1

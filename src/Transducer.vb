@@ -1224,6 +1224,44 @@ Partial Public Class Transducer
 
         Return F2
     End Function
-
-
+    ''' <summary>
+    ''' Sets the logging interval that LogReadingIfTimeToLog waits for: freq seconds, minutes, hours
+    ''' or days by unit (UNIT_SEC to UNIT_DAY); any other unit counts as seconds.
+    ''' </summary>
+    Public Sub SetFrequency(ByVal freq As Integer, ByVal unit As Integer)
+        If unit = UNIT_MIN Then
+            TransFreqSpan = TimeSpan.FromMinutes(freq)
+        ElseIf unit = UNIT_HOUR Then
+            TransFreqSpan = TimeSpan.FromHours(freq)
+        ElseIf unit = UNIT_DAY Then
+            TransFreqSpan = TimeSpan.FromDays(freq)
+        Else
+            TransFreqSpan = TimeSpan.FromSeconds(freq)
+        End If
+    End Sub
+    Public Function FormatTemp(ByVal TempVal As Double) As String
+        Return TempVal.ToString("0.0")
+    End Function
+    ''' <summary>
+    ''' Unit 1, and any code not listed, is Celsius; 2 is Fahrenheit and 3 Kelvin, as
+    ''' TemperatureUnits numbers them. ConvertFromCelsius is the exact inverse.
+    ''' </summary>
+    Public Function ConvertToCelsius(ByVal TempVal As Double, ByVal TempUnit As Integer) As Double
+        If TempUnit = 2 Then
+            TempVal = (TempVal - 32) * 5 / 9
+        End If
+        If TempUnit = 3 Then
+            TempVal -= 273.15
+        End If
+        Return TempVal
+    End Function
+    Public Function ConvertFromCelsius(ByVal TempVal As Double, ByVal TempUnit As Integer) As Double
+        If TempUnit = 2 Then
+            TempVal = TempVal * 9 / 5 + 32
+        End If
+        If TempUnit = 3 Then
+            TempVal += 273.15
+        End If
+        Return TempVal
+    End Function
 End Class

@@ -107,7 +107,7 @@ Public Class clsLocation
     End Property
 
     ''' <summary>Returns a borehole</summary>
-    Public Property Borehole(ByVal idx As Integer) As clsBorehole
+    Default Public Property Borehole(ByVal idx As Integer) As clsBorehole
         Get
             Return LocationBoreholes(idx) 'have to pass back a Borehole
         End Get

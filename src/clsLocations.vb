@@ -27,7 +27,7 @@ Public Class clsLocations
     End Property
 
     ''' <summary>This class provides read/write access to the Locations array through the Location() property</summary>
-    Public Property Location(ByVal Idx As Integer) As clsLocation
+    Default Public Property Location(ByVal Idx As Integer) As clsLocation
         Get
             Return Locations(Idx)
         End Get

@@ -1,6 +1,6 @@
 Imports System.IO
 
-Public Class FormPR16Edit
+Public Class FormEditDevice
 
     Private isSetupMode As Boolean
     Private trans As Transducer
@@ -83,6 +83,9 @@ Public Class FormPR16Edit
 
         Dim units() As String = {"psi", "kPa", "bar", "centibar", "millibar", "kgf/cm²", _
                                  "mmHg (torr)", "inHg", "mH2O"}
+        For i As Integer = 1 To NumPrsrUnits()
+            cboPunit.Items.Add(PressureUnits(i))
+        Next
 
     End Sub
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FormPR16Edit
+Partial Class FormEditDevice
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -49,6 +49,10 @@ Partial Class FormPR16Edit
         Me.btnSave = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.lblPunit = New System.Windows.Forms.Label
+        Me.cboPunit = New System.Windows.Forms.ComboBox
+        Me.lblGain = New System.Windows.Forms.Label
+        Me.cboGain = New System.Windows.Forms.ComboBox
         Me.pnlEdit.SuspendLayout()
         Me.pnlLogFile.SuspendLayout()
         Me.PnlMfg.SuspendLayout()
@@ -64,6 +68,10 @@ Partial Class FormPR16Edit
         Me.pnlEdit.Controls.Add(Me.PnlMfg)
         Me.pnlEdit.Controls.Add(Me.PnlInfo)
         Me.pnlEdit.Controls.Add(Me.btnSave)
+        Me.pnlEdit.Controls.Add(Me.lblPunit)
+        Me.pnlEdit.Controls.Add(Me.cboPunit)
+        Me.pnlEdit.Controls.Add(Me.lblGain)
+        Me.pnlEdit.Controls.Add(Me.cboGain)
         Me.pnlEdit.Controls.Add(Me.btnCancel)
         Me.pnlEdit.Location = New System.Drawing.Point(0, 0)
         Me.pnlEdit.Name = "pnlEdit"
@@ -328,6 +336,37 @@ Partial Class FormPR16Edit
         Me.btnCancel.Text = "Cancel"
         Me.btnCancel.UseVisualStyleBackColor = True
         '
+        'lblPunit
+        '
+        Me.lblPunit.Location = New System.Drawing.Point(150, 140)
+        Me.lblPunit.Name = "lblPunit"
+        Me.lblPunit.Size = New System.Drawing.Size(64, 20)
+        Me.lblPunit.Text = "Pressure:"
+        Me.lblPunit.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cboPunit
+        '
+        Me.cboPunit.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboPunit.Location = New System.Drawing.Point(220, 140)
+        Me.cboPunit.Name = "cboPunit"
+        Me.cboPunit.Size = New System.Drawing.Size(100, 21)
+        '
+        'lblGain
+        '
+        Me.lblGain.Location = New System.Drawing.Point(330, 140)
+        Me.lblGain.Name = "lblGain"
+        Me.lblGain.Size = New System.Drawing.Size(40, 20)
+        Me.lblGain.Text = "Gain:"
+        Me.lblGain.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cboGain
+        '
+        Me.cboGain.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboGain.Items.AddRange(New Object() {"1", "4", "8", "16", "32", "64", "128"})
+        Me.cboGain.Location = New System.Drawing.Point(376, 140)
+        Me.cboGain.Name = "cboGain"
+        Me.cboGain.Size = New System.Drawing.Size(60, 21)
+        '
         'ToolTip1
         '
         Me.ToolTip1.AutoPopDelay = 12000
@@ -335,7 +374,7 @@ Partial Class FormPR16Edit
         Me.ToolTip1.IsBalloon = True
         Me.ToolTip1.ReshowDelay = 100
         '
-        'FormPR16Edit
+        'FormEditDevice
         '
         Me.AcceptButton = Me.btnSave
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -345,7 +384,7 @@ Partial Class FormPR16Edit
         Me.Controls.Add(Me.pnlEdit)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.MinimumSize = New System.Drawing.Size(552, 276)
-        Me.Name = "FormPR16Edit"
+        Me.Name = "FormEditDevice"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Edit PR16 Lab Permeameter Settings"
         Me.pnlEdit.ResumeLayout(False)
@@ -383,4 +422,8 @@ Partial Class FormPR16Edit
     Friend WithEvents pnlLogFile As System.Windows.Forms.Panel
     Friend WithEvents lblSaveReadingsTo As System.Windows.Forms.Label
     Friend WithEvents lblMonitor As System.Windows.Forms.Label
+    Friend WithEvents lblPunit As System.Windows.Forms.Label
+    Friend WithEvents cboPunit As System.Windows.Forms.ComboBox
+    Friend WithEvents lblGain As System.Windows.Forms.Label
+    Friend WithEvents cboGain As System.Windows.Forms.ComboBox
 End Class
