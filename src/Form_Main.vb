@@ -2,16 +2,16 @@ Public Class Form_Main
     Inherits System.Windows.Forms.Form
     Private Const LOGFOLDER As String = "C:\SEC\Monitor\Monitor_Log_Files"
 
-    Private comm As DeviceCommunication
-    Private commThread As System.Threading.Thread
+    Private comm As New DeviceCommunication
+    Private commThread As New System.Threading.Thread(AddressOf comm.MainLoop)
     Private DeviceCount As Integer
     Private OldDeviceCount As Integer
     Private CurrentTransducer As Transducer
-    Private SortOrder() As Integer
+    Private SortOrder(MaxPanels) As Integer
     Private PressureUnit As Integer
     Private strPressureUnit As String
     Private dragPanel As TransducerPanel
-    Private dragPanelIndex As Integer
+    Private dragPanelIndex As Integer = -1
     Private dragStartX As Integer
     Private dragStartY As Integer
     Private dragDownX As Integer
@@ -21,28 +21,28 @@ Public Class Form_Main
     Private needResize As Boolean
 
     'Graphing
-    Private DeviceSeries() As Integer     'Corresp to CBX index. Holds series number for each checked monitor. Null if not checked.
-    Private GraphSeries() As Integer    'Corresp to series num (array index). Holds CBX index of each series. Null if not in use
-    Private LblKeys() As Label
-    Private LblYLbls() As Label
-    Private TrnsPlotNum() As Integer        'Holds the plot number associated with each transducer
-    Private PlotTrnsNum() As Integer        'Holds the transducer number associated with each plot series
-    Private PlotSerNum() As String        'Holds the serial number associated with each plot number
-    Private DeviceSerNum() As String       'Holds the serial number of each currently attached Monitor
-    Private cbxTrans() As CheckBox
+    Private DeviceSeries(MaxPanels) As Integer     'Corresp to CBX index. Holds series number for each checked monitor. Null if not checked.
+    Private GraphSeries(7) As Integer    'Corresp to series num (array index). Holds CBX index of each series. Null if not in use
+    Private LblKeys(7) As Label
+    Private LblYLbls(11) As Label
+    Private TrnsPlotNum(MaxPanels) As Integer        'Holds the plot number associated with each transducer
+    Private PlotTrnsNum(MaxPanels) As Integer        'Holds the transducer number associated with each plot series
+    Private PlotSerNum(MaxPanels) As String        'Holds the serial number associated with each plot number
+    Private DeviceSerNum(MaxPanels) As String       'Holds the serial number of each currently attached Monitor
+    Private cbxTrans(MaxPanels) As CheckBox
     Private numCBXs As Integer
     Private xScaleRange As Double       'x range in seconds. Current graph times start at this negative value and move toward zero
     Private yScaleMax As Double
     Private yScaleMin As Double
-    Private LastYscaleMax() As Double
-    Private LastYscaleMin() As Double
+    Private LastYscaleMax(13) As Double
+    Private LastYscaleMin(13) As Double
     Private lastXbarTime As Date
     Private isGraphRunning As Boolean
     Private isLoggingRunning As Boolean
     Private paintGrid As Boolean
     Private processChecks As Boolean
-    Private frmLiveGraph As FormGraph
-    Private CalibrateText As String
+    Private frmLiveGraph As New FormGraph
+    Private CalibrateText As String = "Zero Pressure"
     Private oldStatus As String
     Private GraphTab As TabPage
     Private testingValue As Integer

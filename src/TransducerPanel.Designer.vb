@@ -273,7 +273,7 @@ Partial Class TransducerPanel
         Me.gbxGuelph.TabIndex = 46
         Me.gbxGuelph.TabStop = False
         Me.gbxGuelph.Text = "Guelph"
-        Me.gbxGuelph.Visible = False
+        Me.gbxGuelph.Visible = True
         '
         'BtnGuelph
         '
