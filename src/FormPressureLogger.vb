@@ -95,7 +95,7 @@ Public Class FormPressureLogger
 
             ' Clear the file. First read the header line, then delete the file
             ' after that, re-write the header line. (Simpler that using file seek and truncate)
-            If System.IO.File.Exists(logFileName) = True Then
+            If My.Computer.FileSystem.FileExists(logFileName) = True Then
 
                 Dim textLine As String = ""
 
@@ -335,7 +335,7 @@ Public Class FormPressureLogger
                 Exit Sub
             End If
 
-            If System.IO.File.Exists(logFileName) Then
+            If My.Computer.FileSystem.FileExists(logFileName) Then
 
                 ' Open the text file containing pressure readings
                 objReader = New System.IO.StreamReader(logFileName)
