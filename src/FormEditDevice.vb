@@ -14,12 +14,12 @@ Public Class FormEditDevice
             tbxName.Text = trans.Name
             LblSerialNumValue.Text = trans.SerialNum
             tbxSerialNumber.Text = trans.SerialNum
-            LblModelValue.Text = trans.Model
+            LblModelValue.Text = trans.ModelName
             lblMfgValue.Text = trans.Mfg
 
             tbxFilename.Text = trans.LogFile
 
-            DisplayMaxPSI(trans.Model)
+            DisplayMaxPSI(trans.ModelName)
 
         End Set
     End Property
@@ -86,6 +86,10 @@ Public Class FormEditDevice
         For i As Integer = 1 To NumPrsrUnits()
             cboPunit.Items.Add(PressureUnits(i))
         Next
+        ' Open on the Monitor's own model, unit and gain, which OK stores back.
+        cboModel.SelectedIndex = trans.Model - 1
+        cboPunit.SelectedIndex = trans.LogPUnit - 1
+        cboGain.SelectedItem = trans.Gain.ToString
 
     End Sub
 
