@@ -248,6 +248,15 @@ Public Class FormPR16Readings
             lblLengthVal.Text = fs.tbLength.Text
             lblSampleDiameterVal.Text = fs.tbSampleDiameter.Text
             lblTemperatureVal.Text = fs.tbTemperature.Text
+            ' What is entered is what is computed and saved to the device.
+            trans.ReservoirDiameter = Val(fs.tbDiameter.Text)
+            trans.AirTubeDiameter = Val(fs.tbAirDiameter.Text)
+            trans.SampleDiameter = Val(fs.tbSampleDiameter.Text)
+            trans.SampleLength = Val(fs.tbLength.Text)
+            trans.HeadHeight = Val(fs.tbHeight.Text)
+            trans.FallingHeadCF = Val(fs.tbCorrectionFactor.Text)
+            trans.PR16Temperature = Val(fs.tbTemperature.Text)
+            trans.IsChanged = True
         End If
     End Sub
 
@@ -362,7 +371,7 @@ Public Class FormPR16Readings
             ' the last recorded one.
             LastFHpressure = Double.MaxValue
 
-            If Not Directory.Exists(LOGFOLDER) Then Directory.CreateDirectory(LOGFOLDER)
+            If Not My.Computer.FileSystem.DirectoryExists(LOGFOLDER) Then My.Computer.FileSystem.CreateDirectory(LOGFOLDER)
             ' The timestamp gives each started test its own file. Two starts within the same
             ' second would share one file.
             currentLogFile = LOGFOLDER & "\" & tbLogFileName.Text.Trim & "_" & DateTime.Now.ToString("yyyy-MM-dd_HH-mm-ss") & ".CSV"
@@ -459,7 +468,7 @@ Public Class FormPR16Readings
         trans.IsChanged = True
     End Sub
 
-    Private Sub rbHrsMin_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbHours.CheckedChanged, rbMinutes.CheckedChanged
+    Private Sub rbHrsMin_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbHours.CheckedChanged, rbMinutes.CheckedChanged, tbRunTime.TextChanged
         tbRunTime.MaxLength = IIf(rbHours.Checked, 2, 3)
         If rbHours.Checked And Val(tbRunTime.Text) > 24 Then tbRunTime.Text = "24"
         RunTimeChanged()
