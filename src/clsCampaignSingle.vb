@@ -506,7 +506,8 @@ Public Class clsCampaignSingle
         Dim S() As String = FileContents.Split(ControlChars.CrLf)
         Dim Headers() As String
         If S.Count > 6 Then
-            Headers = S(1).Split(",")
+            ' BuildNewFile writes the first eight header lines as "Label: value".
+            Headers = Array.ConvertAll(S.Take(8).ToArray(), Function(h) h.Substring(h.IndexOf(":") + 1))
             If Headers.Count = 8 Then
                 CampaignDate = Headers(0).Trim
                 CampaignTime = Headers(1).Trim
@@ -516,7 +517,7 @@ Public Class clsCampaignSingle
                 CampaignReservoirArea = Val(Headers(5))
                 CampaignRadius = Val(Headers(6))
                 CampaignSoilType = Val(Headers(7))
-                Dim SteadyState As String() = S(4).Split(",")
+                Dim SteadyState As String() = Array.ConvertAll(S.SkipWhile(Function(h) Not h.Trim.StartsWith("Steady Flow Rate:")).Take(3).ToArray(), Function(h) h.Substring(h.IndexOf(":") + 1))
                 ' A steady line has exactly three fields. Anything else clears the steady state
                 ' and sets both rates to -1.
                 If SteadyState.Count = 3 Then
@@ -556,7 +557,7 @@ Public Class clsCampaignSingle
                         Try
                             ' The reading counts as invalid only when the status column is exactly
                             ' "NO".
-                            Dim ThisBool As Boolean = Not ReadingStrings(7) = "NO"
+                            Dim ThisBool As Boolean = Not ReadingStrings(7).Trim = "5 minutes with no reservoir drop"
                             ThisRead = New clsReading(ReadingStrings(0), ReadingStrings(2), ThisBool)
                             ThisRead.ReadIntervalTime = ReadingStrings(1)
                             ThisRead.ReadIntervalLevelOfFall = ReadingStrings(3)
