@@ -557,7 +557,7 @@ Public Class clsCampaignSingle
                         Try
                             ' The reading counts as invalid only when the status column is exactly
                             ' "NO".
-                            Dim ThisBool As Boolean = Not ReadingStrings(7).Trim = "5 minutes with no reservoir drop"
+                            Dim ThisBool As Boolean = ReadingStrings(7).Trim = "5 minutes with no reservoir drop"
                             ThisRead = New clsReading(ReadingStrings(0), ReadingStrings(2), ThisBool)
                             ThisRead.ReadIntervalTime = ReadingStrings(1)
                             ThisRead.ReadIntervalLevelOfFall = ReadingStrings(3)

@@ -1,0 +1,131 @@
+Imports System.Threading
+
+''' <summary>The jobs, each through the program's own code: devices, the EEPROM, PR16 and Guelph rules.</summary>
+Public Class JobTests
+
+    ''' <summary>Runs the program's device loop against simulated Monitors until check holds or 10 s pass.</summary>
+    Private Shared Function RunDevices(ByVal folder As String, ByVal check As Func(Of Boolean), Optional ByVal restart As Boolean = True) As Boolean
+        Environment.SetEnvironmentVariable("MCP2210_DEVICES", folder)
+        For i As Integer = 0 To GlobalVars.MaxPanels * 2
+            If restart Or i > 0 Then GlobalVars.transdcrs(i) = New Transducer
+        Next
+        GlobalVars.deviceCount = 0
+        Dim comm As New DeviceCommunication
+        Dim loopThread As New Thread(AddressOf comm.MainLoop) With {.IsBackground = True}
+        loopThread.Start()
+        Dim ok As Boolean = False
+        For tries As Integer = 1 To 100
+            Thread.Sleep(100)
+            If check() Then ok = True : Exit For
+        Next
+        loopThread.Abort()
+        loopThread.Join()
+        Return ok
+    End Function
+
+    Private Shared Function NewDevices(ParamArray psi As String()) As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "devices" & Guid.NewGuid().ToString("N"))
+        For i As Integer = 0 To psi.Length - 1
+            Directory.CreateDirectory(Path.Combine(folder, "SN" & i))
+            File.WriteAllText(Path.Combine(folder, "SN" & i, "pressure.txt"), psi(i))
+        Next
+        Return folder
+    End Function
+
+    <Fact>
+    Public Sub StartFindsTheMonitorsAndReadsTheirPressure()
+        Dim folder As String = NewDevices("2.5", "-1.25")
+        Assert.True(RunDevices(folder, Function() GlobalVars.deviceCount = 2 AndAlso GlobalVars.transdcrs(1).isLoaded AndAlso GlobalVars.transdcrs(1).Pressure <> 0))
+        Assert.Equal("SN0", GlobalVars.transdcrs(0).MfgSerialNum)
+        Assert.Equal(2.5, GlobalVars.transdcrs(0).CalibratedPressure(), 3)
+        Assert.Equal(-1.25, GlobalVars.transdcrs(1).CalibratedPressure(), 3)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAndZeroAreSavedOnTheDeviceAndReadBack()
+        Dim folder As String = NewDevices("1.0")
+        Assert.True(RunDevices(folder, Function() GlobalVars.transdcrs(0).isLoaded))
+        Dim t As Transducer = GlobalVars.transdcrs(0)
+        t.Name = "Tank One"
+        t.SerialNum = "T100"
+        t.Model = 3
+        t.LogPUnit = 3
+        t.Gain = 64
+        t.CalibrationMethod = 2
+        t.AdjPrsrA = -0.75
+        t.IsChanged = True
+        Assert.True(RunDevices(folder, Function() File.Exists(Path.Combine(folder, "SN0", "eeprom.bin")) AndAlso Not t.IsChanged, False))
+        Assert.True(RunDevices(folder, Function() GlobalVars.transdcrs(0).isLoaded AndAlso GlobalVars.transdcrs(0).Pressure <> 0))
+        Dim back As Transducer = GlobalVars.transdcrs(0)
+        Assert.Equal("Tank One", back.Name)
+        Assert.Equal("T100", back.SerialNum)
+        Assert.Equal("5306PV15", back.ModelName)
+        Assert.Equal(3, back.LogPUnit)
+        Assert.Equal(64, back.Gain)
+        Assert.Equal(2, back.CalibrationMethod)
+        Assert.Equal(0.25, back.CalibratedPressure(), 2)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledLoggingOnlyInsideItsWindow()
+        Dim trans As New Transducer With {.LogFile = "Window" & Guid.NewGuid().ToString("N").Substring(0, 6),
+            .LoggingActive = True, .LoggingManual = False, .Frequency = 5, .FreqUnit = 1}
+        trans.StartDate = Now.AddHours(1)
+        trans.EndDate = Now.AddHours(2)
+        trans.LastReading = Now.AddMinutes(-1)
+        Assert.False(trans.LogReadingIfTimeToLog())
+        trans.StartDate = Now.AddHours(-1)
+        Assert.True(trans.LogReadingIfTimeToLog())
+        trans.LoggingActive = False
+        trans.LastReading = Now.AddMinutes(-1)
+        Assert.False(trans.LogReadingIfTimeToLog())
+    End Sub
+
+    <Fact>
+    Public Sub PR16KsatFromFlowRateTemperatureAndGeometry()
+        Dim trans As New Transducer With {.IsConstantHead = True, .ReservoirDiameter = 5.13, .SampleDiameter = 5,
+            .SampleLength = 5, .HeadHeight = 10, .PR16Temperature = 20}
+        trans.PR16FlowRate = 12
+        Assert.Equal(12, trans.PR16AdjFlowRate, 6)
+        Assert.Equal(12 / GlobalVars.CrossSectionalArea(5) * 0.5, trans.PR16CalculateKsat(), 6)
+        trans.PR16Temperature = 25
+        Assert.Equal(12 * (0.000004 * 625 + 0.00005 * 25 + 0.9979), trans.PR16AdjFlowRate, 6)
+        trans.IsConstantHead = False
+        trans.FallingHeadB = 0.002
+        Assert.Equal(5 * GlobalVars.CrossSectionalArea(5.13) / GlobalVars.CrossSectionalArea(5) * 0.002, trans.PR16CalculateKsat(), 9)
+        Assert.Equal(0.5 * 60 * 10, GlobalVars.ConvertKsat(0.5, 1, 2), 6)
+    End Sub
+
+    <Fact>
+    Public Sub GuelphCampaignFileLoadsBack()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "Site" & Guid.NewGuid().ToString("N")) & "\"
+        Directory.CreateDirectory(dir)
+        Dim c As New clsCampaignSingle(dir) With {.ReadDate = "12/14/2026", .ReadTime = "10:15:00", .ReadLocation = "NORTH",
+            .ReadSite = "SITE 1", .HeadHeight = 5, .ReservoirArea = 35.22, .BoreholeRadius = 3, .SoilType = 3,
+            .SteadyNumberIntervals = 2, .SteadyFirstReading = 1}
+        c.ReadingAdd(New clsReading(#10:15:00 AM#, 40, False))
+        Dim r1 As New clsReading(#10:16:00 AM#, 38, False) With {.ReadIntervalTime = 60, .ReadIntervalLevelOfFall = 2}
+        Dim r2 As New clsReading(#10:17:00 AM#, 38, True) With {.ReadIntervalTime = 60}
+        c.ReadingAdd(r1)
+        c.ReadingAdd(r2)
+        c.SetFlowRate(2)
+        c.CalculateResults(True)
+        c.BuildNewFile()
+
+        Dim back As New clsCampaignSingle(dir)
+        back.LoadFromText(c.GetFileContents())
+        Assert.Equal("12/14/2026", back.ReadDate)
+        Assert.Equal("NORTH", back.ReadLocation)
+        Assert.Equal("SITE 1", back.ReadSite)
+        Assert.Equal(5, back.HeadHeight)
+        Assert.Equal(35.22, back.ReservoirArea, 6)
+        Assert.Equal(3, back.BoreholeRadius)
+        Assert.True(back.ReadIsSteadyState)
+        Assert.Equal(Math.Round(2 * 35.22), back.SteadyFlowRate, 6)
+        Assert.True(back.Kfs > 0)
+        Assert.Equal(3, back.ReadingCount())
+        Assert.True(back.Reading(1).ReadValid)
+        Assert.False(back.Reading(2).ReadValid)
+    End Sub
+
+End Class
