@@ -14,6 +14,13 @@ Namespace Microsoft.Office.Interop.Excel
     End Class
 
     Public Class Workbooks
+        ''' <summary>Measures text with ClosedXML's own font, not the system's, which its font library can't list under Mono.</summary>
+        Shared Sub New()
+            Dim library As System.Reflection.Assembly = GetType(XLWorkbook).Assembly
+            LoadOptions.DefaultGraphicEngine = ClosedXML.Graphics.DefaultGraphicEngine.CreateOnlyWithFonts(
+                library.GetManifestResourceStream("ClosedXML.Graphics.Fonts.CarlitoBare-Regular.ttf"), New IO.Stream() {})
+        End Sub
+
         ''' <summary>Opens an existing workbook; a missing file throws, as Excel does.</summary>
         Public Function Open(ByVal fileName As String) As Workbook
             Return New Workbook(New XLWorkbook(fileName.Replace("\"c, IO.Path.DirectorySeparatorChar)))
