@@ -82,6 +82,20 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub LoggedValueIsTheAverageOfTheLastReadingsInTheLogUnit()
+        Dim t As New Transducer With {.isLoaded = True, .Gain = 32}
+        t.UpdateAverages()
+        For Each raw As Integer In {1000, 2000, 3000}
+            t.Pressure = raw
+            t.UpdateAverages()
+        Next
+        Dim psi As Double = 2000 * 0.000435869
+        Assert.Equal(psi.ToString("0.00"), t.StabilizedPressure(10, 1))
+        Assert.Equal((psi * 6.8947573).ToString("0.00"), t.StabilizedPressure(10, 3))
+        Assert.Equal((3000 * 0.000435869).ToString("0.00"), t.StabilizedPressure(1, 1))
+    End Sub
+
+    <Fact>
     Public Sub PR16KsatFromFlowRateTemperatureAndGeometry()
         Dim trans As New Transducer With {.IsConstantHead = True, .ReservoirDiameter = 5.13, .SampleDiameter = 5,
             .SampleLength = 5, .HeadHeight = 10, .PR16Temperature = 20}
