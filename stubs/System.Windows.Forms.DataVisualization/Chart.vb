@@ -9,7 +9,6 @@ Imports System.Windows.Forms
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum AxisEnabled
-        Auto
         [True]
         [False]
     End Enum
@@ -20,62 +19,24 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ChartValueType
-        Auto
-        [Double]
-        [Single]
-        Int32
         Int64
-        UInt32
-        UInt64
-        [String]
-        DateTime
-        [Date]
-        Time
-        DateTimeOffset
     End Enum
 
     Public Enum DateTimeIntervalType
-        Auto
         Number
-        Years
-        Months
-        Weeks
-        Days
-        Hours
-        Minutes
         Seconds
-        Milliseconds
-        NotSet
     End Enum
 
     Public Enum Docking
         Top
-        Right
-        Bottom
-        Left
     End Enum
 
     Public Enum MarkerStyle
-        None
         Square
-        Circle
-        Diamond
-        Triangle
-        Cross
-        Star4
-        Star5
-        Star6
-        Star10
     End Enum
 
     Public Enum SeriesChartType
-        Point
-        FastPoint
-        Bubble
         Line
-        Spline
-        StepLine
-        FastLine
     End Enum
 
     Public Class ElementPosition
@@ -109,7 +70,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         ''' <summary>NaN lets the chart fit the axis to the points.</summary>
         Public Property Minimum As Double = Double.NaN
         Public Property Maximum As Double = Double.NaN
-        Public Property Enabled As AxisEnabled = AxisEnabled.Auto
+        Public Property Enabled As AxisEnabled = AxisEnabled.[True]
         Public Property IsLabelAutoFit As Boolean = True
         Public Property IntervalType As DateTimeIntervalType
         Public Property IntervalOffsetType As DateTimeIntervalType
