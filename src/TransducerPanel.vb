@@ -87,6 +87,8 @@ Public Class TransducerPanel
 
         ' e.X and e.Y are relative to the control that raised the event, not to pnlMouse.
         myParentForm.PanelMouseDown(panelIndex, e.X, e.Y)
+        ' Moving the panel onto the form drops the mouse capture under Mono; it is taken again.
+        sender.Capture = False : sender.Capture = True
     End Sub
 
     Private Sub pnlMouse_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
