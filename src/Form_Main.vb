@@ -321,6 +321,7 @@ Public Class Form_Main
         frmLiveGraph.TopLevel = False
         PnlLiveParent.Controls.Add(frmLiveGraph)
         frmLiveGraph.Show()
+        AdjustYLabels()
         lblStatus.Visible = True
     End Sub
     Private Sub TimerMainDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMainDisplay.Tick
