@@ -1,6 +1,7 @@
 Imports System.Threading
 
 ''' <summary>The jobs, each through the program's own code: devices, the EEPROM, PR16 and Guelph rules.</summary>
+<Collection("Monitors")>
 Public Class JobTests
 
     ''' <summary>Runs the program's device loop against simulated Monitors until check holds or 10 s pass.</summary>

@@ -1,0 +1,125 @@
+Imports System.Threading
+Imports System.Windows.Forms
+
+''' <summary>The main window's jobs, run on the sample Monitors: zero, drag, live graph, logging for all, tooltips.</summary>
+<Collection("Monitors")>
+Public Class MainWindowTests
+
+    ''' <summary>Pumps the window's messages until check holds or 15 s pass.</summary>
+    Private Shared Function Pump(ByVal check As Func(Of Boolean)) As Boolean
+        For tries As Integer = 1 To 300
+            Application.DoEvents()
+            If check() Then Return True
+            Thread.Sleep(50)
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Starts the main window on a copy of the sample Monitors, or again on the same copy.</summary>
+    Private Shared Function StartMainWindow(ByRef folder As String) As Form_Main
+        If folder Is Nothing Then
+            folder = Path.Combine(Path.GetTempPath(), "devices" & Guid.NewGuid().ToString("N"))
+            For Each device As String In Directory.GetDirectories("devices")
+                Dim copy As String = Path.Combine(folder, Path.GetFileName(device))
+                Directory.CreateDirectory(copy)
+                File.Copy(Path.Combine(device, "eeprom.bin"), Path.Combine(copy, "eeprom.bin"))
+                File.WriteAllText(Path.Combine(copy, "pressure.txt"), "2.5")
+            Next
+        End If
+        Environment.SetEnvironmentVariable("MCP2210_DEVICES", folder)
+        GlobalVars.deviceCount = 0
+        Dim main As New Form_Main
+        main.Show()
+        Assert.True(Pump(Function() main.lblStatus.Text = "2 Monitor Transducers found" AndAlso
+                             GlobalVars.tPanels(0).lblDeviceName.Text.Length > 0 AndAlso GlobalVars.tPanels(1).lblDeviceName.Text.Length > 0))
+        Return main
+    End Function
+
+    Private Shared Sub CloseMainWindow(ByVal main As Form_Main)
+        main.Close()
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ZeroMakesEveryReadingZeroAndIsSavedOnTheDevice()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Assert.NotEqual(0, GlobalVars.transdcrs(0).CalibratedPressure(), 2)
+        main.ToolStripMenuItemZero.PerformClick()
+        Assert.True(Pump(Function() Not GlobalVars.transdcrs(0).IsChanged AndAlso Not GlobalVars.transdcrs(1).IsChanged))
+        CloseMainWindow(main)
+        main = StartMainWindow(folder)
+        Assert.True(Pump(Function() GlobalVars.transdcrs(1).Pressure <> 0))
+        Assert.Equal(0, GlobalVars.transdcrs(0).CalibratedPressure(), 2)
+        Assert.Equal(0, GlobalVars.transdcrs(1).CalibratedPressure(), 2)
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingAPanelAboveAnotherReordersThemOnTheDevices()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim lower As Integer = If(GlobalVars.tPanels(0).displayNumber = 1, 0, 1)
+        Dim serial As String = GlobalVars.transdcrs(lower).SerialNum
+        main.PanelMouseDown(lower, 10, 10)
+        main.PanelMouseMove(lower, 10, -1000)
+        main.PanelMouseUp(lower, 10, -1000)
+        Assert.Equal(0, GlobalVars.tPanels(lower).displayNumber)
+        Assert.True(Pump(Function() Not GlobalVars.transdcrs(0).IsChanged AndAlso Not GlobalVars.transdcrs(1).IsChanged))
+        CloseMainWindow(main)
+        main = StartMainWindow(folder)
+        Dim first As Integer = If(GlobalVars.tPanels(0).displayNumber = 0, 0, 1)
+        Assert.Equal(serial, GlobalVars.transdcrs(first).SerialNum)
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub LiveGraphPlotsTheChosenMonitorsAndReturnsToThePanels()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        main.ToolStripMenuItemLiveGraph.PerformClick()
+        Assert.True(main.PnlLiveGraph.Visible)
+        ' The designer made the start button private.
+        Dim btnStart As Button = GetType(Form_Main).GetProperty("BtnStart", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
+        main.BtnSelectAll.PerformClick()
+        btnStart.PerformClick()
+        Assert.True(Pump(Function() main.LblKey1.Visible AndAlso main.LblKey1.Text = GlobalVars.transdcrs(0).StabilizedPressure(10, 1)))
+        main.BtnStop.PerformClick()
+        Assert.Equal("Resume", btnStart.Text)
+        Assert.True(main.BtnClear.Enabled)
+        main.BtnCloseGraph.PerformClick()
+        Assert.True(main.PnlMain.Visible)
+        Assert.False(main.PnlLiveGraph.Visible)
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub StartAndStopLoggingActOnEveryMonitorWithALogFile()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        GlobalVars.transdcrs(0).LogFile = "All" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        GlobalVars.transdcrs(1).LogFile = GlobalVars.transdcrs(0).LogFile
+        main.ToolStripMenuItemStartLogging.PerformClick()
+        Assert.True(GlobalVars.transdcrs(0).LoggingActive And GlobalVars.transdcrs(1).LoggingActive)
+        Assert.Equal("Logging is ON", GlobalVars.tPanels(1).lblLoggingStatus.Text)
+        main.ToolStripMenuItemStopLogging.PerformClick()
+        Assert.False(GlobalVars.transdcrs(0).LoggingActive Or GlobalVars.transdcrs(1).LoggingActive)
+        GlobalVars.transdcrs(1).LogFile = ""
+        main.ToolStripMenuItemStartLogging.PerformClick()
+        Assert.True(GlobalVars.transdcrs(0).LoggingActive)
+        Assert.False(GlobalVars.transdcrs(1).LoggingActive)
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub ShowTooltipsTurnsThePanelTooltipsOnAndOff()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        main.ToolStripMenuItemShowTooltips.PerformClick()
+        Assert.True(GlobalVars.tPanels(1).ToolTip1.Active)
+        main.ToolStripMenuItemShowTooltips.PerformClick()
+        Assert.False(GlobalVars.tPanels(1).ToolTip1.Active)
+        CloseMainWindow(main)
+    End Sub
+
+End Class
