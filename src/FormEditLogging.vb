@@ -18,12 +18,12 @@ Public Class FormEditLogging
             ' FreqUnit starts at 1 and the list index at 0. A unit outside 1 to 4, or a date the
             ' pickers reject, throws, and then the unit and both dates all go back to defaults.
             cboFrequency.SelectedIndex = trans.FreqUnit - 1
-            dtpStart.Text = trans.StartDate
-            dtpEnd.Text = trans.EndDate
+            dtpStart.Value = trans.StartDate
+            dtpEnd.Value = trans.EndDate
         Catch ex As Exception
             cboFrequency.SelectedIndex = 0
-            dtpStart.Text = Date.Now
-            dtpEnd.Text = DateAdd(DateInterval.Day, 1, Date.Now)
+            dtpStart.Value = Date.Now
+            dtpEnd.Value = DateAdd(DateInterval.Day, 1, Date.Now)
         End Try
         ' The designer already checks rbManual and disables the pickers. Only the scheduled branch
         ' raises CheckedChanged, which enables them.
@@ -164,21 +164,21 @@ Public Class FormEditLogging
         dtpEnd.Enabled = enabled
     End Sub
 
-    Private Sub tbxFrequency_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbxFrequency_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbxFrequency.KeyPress
         'allow only numbers and backspaces
         If Not Char.IsDigit(e.KeyChar) And Asc(e.KeyChar) <> 8 Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub tbxFilename_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbxFilename_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbxFilename.KeyPress
         'disallow periods and slashes since the file extension is automatic
         If e.KeyChar = "." Or e.KeyChar = "/" Or e.KeyChar = "\" Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub tbxFilename_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbxFilename_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxFilename.TextChanged
         tbxFilename.Text = tbxFilename.Text.Replace("/", "").Replace("\", "")
     End Sub
 

@@ -159,8 +159,8 @@ Public Class FormPressureLogger
             trans.LoggingManual = dlgLogging.rbManual.Checked
 
             Try
-                trans.StartDate = CDate(dlgLogging.dtpStart.Text)
-                trans.EndDate = CDate(dlgLogging.dtpEnd.Text)
+                trans.StartDate = dlgLogging.dtpStart.Value
+                trans.EndDate = dlgLogging.dtpEnd.Value
             Catch ex As Exception
                 trans.StartDate = Date.Now
                 trans.EndDate = Date.Now
