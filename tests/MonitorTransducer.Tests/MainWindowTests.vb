@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Threading
 Imports System.Windows.Forms
 
@@ -108,6 +109,38 @@ Public Class MainWindowTests
         main.ToolStripMenuItemStartLogging.PerformClick()
         Assert.True(GlobalVars.transdcrs(0).LoggingActive)
         Assert.False(GlobalVars.transdcrs(1).LoggingActive)
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub LoggingSetupInThePressureLoggerSchedulesTheMonitorsLogging()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim trans As Transducer = GlobalVars.transdcrs(0)
+        trans.LogFile = "Sched" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Directory.CreateDirectory("C:/SEC/Monitor/Monitor_Log_Files")
+        File.WriteAllText("C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt", "")
+        main.PanelButtonClicked(0, 1)
+        Dim logger As FormPressureLogger = Application.OpenForms.OfType(Of FormPressureLogger).Single()
+        Dim start As Date = Now.AddHours(1)
+        ' Logging Setup is modal: a timer fills it in and saves it once it is open.
+        Dim fill As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler fill.Tick, Sub()
+                                  Dim setup As FormEditLogging = Application.OpenForms.OfType(Of FormEditLogging).FirstOrDefault()
+                                  If setup Is Nothing OrElse Not setup.Visible Then Exit Sub
+                                  fill.Stop()
+                                  setup.rbSchedule.Checked = True
+                                  setup.dtpStart.Value = start
+                                  setup.dtpEnd.Value = start.AddHours(1)
+                                  setup.btnSave.PerformClick()
+                              End Sub
+        fill.Start()
+        logger.btnLogSetup.PerformClick()
+        Assert.True(trans.LoggingActive)
+        Assert.False(trans.LoggingManual)
+        Assert.Equal(start.ToString(), trans.StartDate.ToString())
+        Assert.StartsWith("Logging scheduled for", logger.lblLoggingStatus.Text)
+        logger.Close()
         CloseMainWindow(main)
     End Sub
 
