@@ -36,9 +36,50 @@ Public Class MainWindowTests
         Return main
     End Function
 
+    ''' <summary>Runs the steps on a modal dialog of type T as soon as it is open.</summary>
+    Private Shared Sub WhenOpen(Of T As Form)(ByVal steps As Action(Of T))
+        Dim fill As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler fill.Tick, Sub()
+                                  Dim dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
+                                  If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                                  fill.Stop()
+                                  steps(dialog)
+                              End Sub
+        fill.Start()
+    End Sub
+
     Private Shared Sub CloseMainWindow(ByVal main As Form_Main)
         main.Close()
         main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MonitorSettingsAreSavedOnTheDeviceAndCancelChangesNothing()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim serial As String = GlobalVars.transdcrs(0).SerialNum
+        WhenOpen(Of FormEditDevice)(Sub(settings)
+                                        settings.tbxName.Text = "Renamed"
+                                        settings.cboPunit.SelectedIndex = 2
+                                        settings.cboGain.SelectedIndex = 5
+                                        settings.btnSave.PerformClick()
+                                    End Sub)
+        main.PanelButtonClicked(0, 9)
+        Assert.Equal("Monitor: Renamed", GlobalVars.tPanels(0).lblDeviceName.Text)
+        WhenOpen(Of FormEditDevice)(Sub(settings)
+                                        settings.tbxName.Text = "Not kept"
+                                        settings.btnCancel.PerformClick()
+                                    End Sub)
+        main.PanelButtonClicked(0, 9)
+        Assert.Equal("Renamed", GlobalVars.transdcrs(0).Name)
+        Assert.True(Pump(Function() Not GlobalVars.transdcrs(0).IsChanged))
+        CloseMainWindow(main)
+        main = StartMainWindow(folder)
+        Dim back As Transducer = GlobalVars.transdcrs.First(Function(t) t.SerialNum = serial)
+        Assert.Equal("Renamed", back.Name)
+        Assert.Equal(3, back.LogPUnit)
+        Assert.Equal(64, back.Gain)
+        CloseMainWindow(main)
     End Sub
 
     <Fact>
@@ -123,18 +164,12 @@ Public Class MainWindowTests
         main.PanelButtonClicked(0, 1)
         Dim logger As FormPressureLogger = Application.OpenForms.OfType(Of FormPressureLogger).Single()
         Dim start As Date = Now.AddHours(1)
-        ' Logging Setup is modal: a timer fills it in and saves it once it is open.
-        Dim fill As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler fill.Tick, Sub()
-                                  Dim setup As FormEditLogging = Application.OpenForms.OfType(Of FormEditLogging).FirstOrDefault()
-                                  If setup Is Nothing OrElse Not setup.Visible Then Exit Sub
-                                  fill.Stop()
-                                  setup.rbSchedule.Checked = True
-                                  setup.dtpStart.Value = start
-                                  setup.dtpEnd.Value = start.AddHours(1)
-                                  setup.btnSave.PerformClick()
-                              End Sub
-        fill.Start()
+        WhenOpen(Of FormEditLogging)(Sub(setup)
+                                         setup.rbSchedule.Checked = True
+                                         setup.dtpStart.Value = start
+                                         setup.dtpEnd.Value = start.AddHours(1)
+                                         setup.btnSave.PerformClick()
+                                     End Sub)
         logger.btnLogSetup.PerformClick()
         Assert.True(trans.LoggingActive)
         Assert.False(trans.LoggingManual)
