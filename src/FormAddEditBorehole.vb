@@ -142,6 +142,7 @@ Public Class FormAddEditBorehole
             'Save the changes to the borehole.
             EditBorehole.WriteBoreholeInfo()
         End If
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 

@@ -44,7 +44,6 @@ Partial Class FormAddEditLocation
         'BtnSave
         '
         Me.BtnSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.BtnSave.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.BtnSave.Location = New System.Drawing.Point(292, 169)
         Me.BtnSave.Name = "BtnSave"
         Me.BtnSave.Size = New System.Drawing.Size(92, 45)

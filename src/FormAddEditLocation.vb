@@ -125,6 +125,9 @@ Public Class FormAddEditLocation
             EditLocation.WriteLocationInfo()
         End If
 
+        ' Set here rather than on the button: under Mono a button's OK closes the dialog even
+        ' when a check above puts None back.
+        DialogResult = Windows.Forms.DialogResult.OK
         Close()
 
     End Sub
