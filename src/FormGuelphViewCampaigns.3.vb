@@ -131,9 +131,13 @@ Partial Public Class FormGuelphViewCampaigns
                         SHCamp.ReadIsSaved) Then
                 ' Column 2 is the index within this site's single list and column 3 the head
                 ' height. LoadSinglePanel reads both back.
-                dgvCampaigns.Rows.Add(CurrentLocation.Name, CurrentSite.Name, i, _
+                ' The row is filled before it is added: under Mono, Rows.Add(values) raises
+                ' CurrentCellChanged before it sets the values.
+                Dim row As New DataGridViewRow
+                row.CreateCells(dgvCampaigns, CurrentLocation.Name, CurrentSite.Name, i, _
                         SHCamp.HeadHeight, SHCamp.ReadDate, SHCamp.ReadTime, "SINGLE HEAD", _
                         SHCamp.HeadHeight.ToString & " cm", FormatKsat(SHCamp.Kfs) & " cm/min")
+                dgvCampaigns.Rows.Add(row)
 
             End If
         Next
@@ -142,9 +146,11 @@ Partial Public Class FormGuelphViewCampaigns
         If isViewCampaignsMode Then
             For i As Integer = 0 To CurrentSite.DHCampaignCount - 1
                 DHCamp = CurrentSite.CampaignDouble(i)
-                dgvCampaigns.Rows.Add(CurrentLocation.Name, CurrentSite.Name, i, _
+                Dim row As New DataGridViewRow
+                row.CreateCells(dgvCampaigns, CurrentLocation.Name, CurrentSite.Name, i, _
                         1, DHCamp.ReadDate, DHCamp.ReadTime, "DOUBLE HEAD", "", _
                         FormatKsat(DHCamp.Kfs) & " cm/min")
+                dgvCampaigns.Rows.Add(row)
             Next
         End If
 
