@@ -130,6 +130,9 @@ Public Class FormCalibration
 
                 dgvMonitors.Item(DGVColMdlN, i).Value = transducer.Model
             Next
+            ' Under Mono the first cell is already in edit mode here, with an empty editor that
+            ' Save would write back as the name; the editor takes the cell's value again.
+            dgvMonitors.RefreshEdit()
         End If
 
         ' tbZero has no TextChanged handler, so the zero point is marked unset here. With no
