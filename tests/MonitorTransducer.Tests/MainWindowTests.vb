@@ -180,6 +180,43 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CalibrationFitsTheFivePointsAndIsSavedOnTheDevices()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim serial As String = GlobalVars.transdcrs(0).SerialNum
+        Dim calibration As New FormCalibration
+        calibration.Show()
+        calibration.tbNegMax.Text = "-10"
+        calibration.tbNegHalfMax.Text = "-5"
+        calibration.tbHalfMax.Text = "5"
+        calibration.tbMax.Text = "10"
+        ' Each Monitor reads 2 % high and 0.1 psi over at every reference pressure.
+        Dim captures As Button() = {calibration.btnNegMax, calibration.btnNegHalfMax, calibration.btnZero, calibration.btnHalfMax, calibration.btnMax}
+        Dim references As Double() = {-10, -5, 0, 5, 10}
+        For k As Integer = 0 To 4
+            Dim reads As Double = references(k) * 1.02 + 0.1
+            For Each device As String In Directory.GetDirectories(folder)
+                File.WriteAllText(Path.Combine(device, "pressure.txt"), reads.ToString(Globalization.CultureInfo.InvariantCulture))
+            Next
+            Assert.True(Pump(Function() Math.Abs(CDbl(calibration.dgvMonitors.Item(3, 1).Value) - reads) < 0.001))
+            captures(k).PerformClick()
+        Next
+        calibration.btnCalibrate.PerformClick()
+        Assert.Equal(-0.1 / 1.02, GlobalVars.transdcrs(0).NewAdjA, 4)
+        Assert.Equal(1 / 1.02, GlobalVars.transdcrs(0).NewAdjB, 4)
+        Assert.Equal(0, GlobalVars.transdcrs(0).NewAdjC, 6)
+        calibration.btnSave.PerformClick()
+        Assert.True(Pump(Function() Not GlobalVars.transdcrs(0).IsChanged AndAlso Not GlobalVars.transdcrs(1).IsChanged))
+        CloseMainWindow(main)
+        main = StartMainWindow(folder)
+        Dim back As Transducer = GlobalVars.transdcrs.First(Function(t) t.SerialNum = serial)
+        Assert.Equal(1 / 1.02, back.AdjPrsrB, 4)
+        Assert.Equal(10, back.CalibratedPressure(), 2)
+        Assert.False(String.IsNullOrEmpty(back.Name))
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
     Public Sub ShowTooltipsTurnsThePanelTooltipsOnAndOff()
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
