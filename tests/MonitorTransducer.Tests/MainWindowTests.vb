@@ -6,9 +6,9 @@ Imports System.Windows.Forms
 <Collection("Monitors")>
 Public Class MainWindowTests
 
-    ''' <summary>Pumps the window's messages until check holds or 15 s pass.</summary>
-    Private Shared Function Pump(ByVal check As Func(Of Boolean)) As Boolean
-        For tries As Integer = 1 To 300
+    ''' <summary>Pumps the window's messages until check holds or the seconds pass.</summary>
+    Private Shared Function Pump(ByVal check As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+        For tries As Integer = 1 To seconds * 20
             Application.DoEvents()
             If check() Then Return True
             Thread.Sleep(50)
@@ -36,17 +36,23 @@ Public Class MainWindowTests
         Return main
     End Function
 
-    ''' <summary>Runs the steps on a modal dialog of type T as soon as it is open.</summary>
-    Private Shared Sub WhenOpen(Of T As Form)(ByVal steps As Action(Of T))
+    ''' <summary>Runs the steps on a modal dialog of type T (of that class name, if given) as soon as it is open.</summary>
+    Private Shared Sub WhenOpen(Of T As Form)(ByVal steps As Action(Of T), Optional ByVal className As String = Nothing)
         Dim fill As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler fill.Tick, Sub()
-                                  Dim dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault()
-                                  If dialog Is Nothing OrElse Not dialog.Visible Then Exit Sub
+                                  Dim dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault(
+                                      Function(f) f.Visible AndAlso (className Is Nothing OrElse f.GetType().Name = className))
+                                  If dialog Is Nothing Then Exit Sub
                                   fill.Stop()
                                   steps(dialog)
                               End Sub
         fill.Start()
     End Sub
+
+    ''' <summary>A button that the designer made private.</summary>
+    Private Shared Function PrivateButton(ByVal form As Form, ByVal name As String) As Button
+        Return form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+    End Function
 
     Private Shared Sub CloseMainWindow(ByVal main As Form_Main)
         main.Close()
@@ -121,8 +127,7 @@ Public Class MainWindowTests
         Dim main As Form_Main = StartMainWindow(folder)
         main.ToolStripMenuItemLiveGraph.PerformClick()
         Assert.True(main.PnlLiveGraph.Visible)
-        ' The designer made the start button private.
-        Dim btnStart As Button = GetType(Form_Main).GetProperty("BtnStart", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
+        Dim btnStart As Button = PrivateButton(main, "BtnStart")
         main.BtnSelectAll.PerformClick()
         btnStart.PerformClick()
         Assert.True(Pump(Function() main.LblKey1.Visible AndAlso main.LblKey1.Text = GlobalVars.transdcrs(0).StabilizedPressure(10, 1)))
@@ -213,6 +218,39 @@ Public Class MainWindowTests
         Assert.Equal(1 / 1.02, back.AdjPrsrB, 4)
         Assert.Equal(10, back.CalibratedPressure(), 2)
         Assert.False(String.IsNullOrEmpty(back.Name))
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub PR16FallingHeadRunStopsBelowItsEndHeightWithKsatAndItsFile()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim pressureFile As String = Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt")
+        File.WriteAllText(pressureFile, "0.1")
+        Assert.True(Pump(Function() Math.Abs(GlobalVars.transdcrs(0).CalibratedPressure() - 0.1) < 0.001))
+        main.PanelButtonClicked(0, 2)
+        Dim pr16 As FormPR16Readings = Application.OpenForms.OfType(Of FormPR16Readings).Single()
+        Assert.True(Pump(Function() Not pr16.tmrStartup.Enabled))
+        pr16.tbLogFileName.Text = "Falling" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        pr16.rbFallingHead.Checked = True
+        Dim ended As Boolean = False
+        WhenOpen(Of Form)(Sub(message)
+                              ended = True
+                              message.Close()
+                          End Sub, "MessageBoxForm")
+        PrivateButton(pr16, "btnStart").PerformClick()
+        ' The head falls from about 7 cm to below the 0.5 cm end height (4.5 cm correction factor included).
+        For Each psi As String In {"0.08", "0.06", "0.04", "0.02", "0", "-0.02", "-0.04", "-0.06", "-0.08"}
+            File.WriteAllText(pressureFile, psi)
+            Pump(Function() ended, 2)
+        Next
+        Assert.True(Pump(Function() ended))
+        Assert.True(Val(pr16.lblKsatVal.Text) > 0)
+        Dim csv As String = File.ReadAllText(Directory.GetFiles("C:/SEC/Monitor/PR16_Log_Files", pr16.tbLogFileName.Text & "_*.CSV").Single())
+        Assert.Contains("Falling Head Measurement", csv)
+        Assert.Contains(Environment.NewLine & "2, ", csv)
+        Assert.Contains("Ksat: " & pr16.lblKsatVal.Text, csv)
+        pr16.Close()
         CloseMainWindow(main)
     End Sub
 
