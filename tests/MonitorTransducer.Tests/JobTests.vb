@@ -111,21 +111,32 @@ Public Class JobTests
         Assert.Equal(0.5 * 60 * 10, GlobalVars.ConvertKsat(0.5, 1, 2), 6)
     End Sub
 
-    <Fact>
-    Public Sub GuelphCampaignFileLoadsBack()
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "Site" & Guid.NewGuid().ToString("N")) & "\"
-        Directory.CreateDirectory(dir)
-        Dim c As New clsCampaignSingle(dir) With {.ReadDate = "12/14/2026", .ReadTime = "10:15:00", .ReadLocation = "NORTH",
-            .ReadSite = "SITE 1", .HeadHeight = 5, .ReservoirArea = 35.22, .BoreholeRadius = 3, .SoilType = 3,
+    ''' <summary>A campaign of the site folder dir, steady at the rate of fall given, written to its file.</summary>
+    Private Shared Function SteadyCampaign(ByVal dir As String, ByVal head As Integer, ByVal rateOfFall As Double) As clsCampaignSingle
+        Dim c As New clsCampaignSingle(dir) With {.ReadDate = "12/14/2026", .ReadTime = "10:1" & head & ":00", .ReadLocation = "NORTH",
+            .ReadSite = "SITE 1", .HeadHeight = head, .ReservoirArea = 35.22, .BoreholeRadius = 3, .SoilType = 3,
             .SteadyNumberIntervals = 2, .SteadyFirstReading = 1}
         c.ReadingAdd(New clsReading(#10:15:00 AM#, 40, False))
         Dim r1 As New clsReading(#10:16:00 AM#, 38, False) With {.ReadIntervalTime = 60, .ReadIntervalLevelOfFall = 2}
         Dim r2 As New clsReading(#10:17:00 AM#, 38, True) With {.ReadIntervalTime = 60}
         c.ReadingAdd(r1)
         c.ReadingAdd(r2)
-        c.SetFlowRate(2)
+        c.SetFlowRate(rateOfFall)
         c.CalculateResults(True)
         c.BuildNewFile()
+        Return c
+    End Function
+
+    Private Shared Function NewSiteFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "Site" & Guid.NewGuid().ToString("N")) & "\"
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    <Fact>
+    Public Sub GuelphCampaignFileLoadsBack()
+        Dim dir As String = NewSiteFolder()
+        Dim c As clsCampaignSingle = SteadyCampaign(dir, 5, 2)
 
         Dim back As New clsCampaignSingle(dir)
         back.LoadFromText(c.GetFileContents())
@@ -141,6 +152,26 @@ Public Class JobTests
         Assert.Equal(3, back.ReadingCount())
         Assert.True(back.Reading(1).ReadValid)
         Assert.False(back.Reading(2).ReadValid)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleHeadFromA5AndA10CmCampaignIsSavedAndLoadsBack()
+        Dim dir As String = NewSiteFolder()
+        Dim doubleHead As New clsCampaignDouble(dir) With {.ReadDate = "12/15/2026", .ReadTime = "00:01",
+            .Single1 = SteadyCampaign(dir, 5, 20), .Single2 = SteadyCampaign(dir, 10, 30)}
+        doubleHead.CalculateDoubleAndAverage()
+        ' Both heads steady at 20 and 30 cm/min in a 3 cm borehole of soil category 3, as run on the sample Monitor.
+        Assert.Equal(0.750243, doubleHead.Kfs, 5)
+        Assert.Equal(0.228577, doubleHead.PhiM, 5)
+        Assert.Equal((doubleHead.Single1.Kfs + doubleHead.Single2.Kfs) / 2, doubleHead.AveKfs, 9)
+        doubleHead.SaveCampaignFile()
+        Dim back As New clsCampaignDouble(dir)
+        back.LoadCampaignFile(doubleHead.PathFileName())
+        Assert.Equal(doubleHead.Kfs, back.Kfs, 9)
+        Assert.Equal(doubleHead.AveKfs, back.AveKfs, 9)
+        Assert.Equal(5, back.Single1.HeadHeight)
+        Assert.Equal(10, back.Single2.HeadHeight)
+        Assert.Equal(30, back.Single2.SteadyRateOfFall, 6)
     End Sub
 
 End Class
