@@ -255,6 +255,34 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub PR16ConstantHeadRunReadsEverySixSecondsForAMinuteAndStopsWhenAsked()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim pressureFile As String = Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt")
+        main.PanelButtonClicked(0, 2)
+        Dim pr16 As FormPR16Readings = Application.OpenForms.OfType(Of FormPR16Readings).Single()
+        Assert.True(Pump(Function() Not pr16.tmrStartup.Enabled))
+        pr16.tbLogFileName.Text = "Constant" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        pr16.tbRunTime.Text = "1"
+        PrivateButton(pr16, "btnStart").PerformClick()
+        Assert.True(Pump(Function() pr16.dgvReadings.RowCount = 1))
+        File.WriteAllText(pressureFile, "2.4")
+        Dim started As Date = Now
+        Assert.True(Pump(Function() pr16.dgvReadings.RowCount = 2))
+        Assert.InRange((Now - started).TotalSeconds, 3, 8)
+        Assert.True(Val(pr16.dgvReadings(5, 1).Value) > 0)
+        WhenOpen(Of Form)(Sub(question) question.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick(), "MessageBoxForm")
+        PrivateButton(pr16, "btnStart").PerformClick()
+        Assert.Equal("Start", PrivateButton(pr16, "btnStart").Text)
+        Dim csv As String = File.ReadAllText(Directory.GetFiles("C:/SEC/Monitor/PR16_Log_Files", pr16.tbLogFileName.Text & "_*.CSV").Single())
+        Assert.Contains("Constant Head Measurement", csv)
+        Assert.Contains("Run test for: 1 minute", csv)
+        Assert.Contains(Environment.NewLine & "2, ", csv)
+        pr16.Close()
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
     Public Sub ShowTooltipsTurnsThePanelTooltipsOnAndOff()
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
