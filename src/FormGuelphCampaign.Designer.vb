@@ -898,10 +898,10 @@ Partial Class FormGuelphCampaign
         Me.LblPressure.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.LblPressure.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblPressure.ForeColor = System.Drawing.Color.DarkGray
-        Me.LblPressure.Location = New System.Drawing.Point(8, 667)
+        Me.LblPressure.Location = New System.Drawing.Point(8, 657)
         Me.LblPressure.Margin = New System.Windows.Forms.Padding(0)
         Me.LblPressure.Name = "LblPressure"
-        Me.LblPressure.Size = New System.Drawing.Size(120, 30)
+        Me.LblPressure.Size = New System.Drawing.Size(120, 40)
         Me.LblPressure.TabIndex = 918
         Me.LblPressure.Text = "----- cmH2O"
         Me.LblPressure.TextAlign = System.Drawing.ContentAlignment.BottomCenter

@@ -463,10 +463,10 @@ Partial Class FormPR16Readings
         Me.lblWeight.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblWeight.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblWeight.ForeColor = System.Drawing.Color.LightGray
-        Me.lblWeight.Location = New System.Drawing.Point(9, 619)
+        Me.lblWeight.Location = New System.Drawing.Point(9, 609)
         Me.lblWeight.Margin = New System.Windows.Forms.Padding(0)
         Me.lblWeight.Name = "lblWeight"
-        Me.lblWeight.Size = New System.Drawing.Size(120, 30)
+        Me.lblWeight.Size = New System.Drawing.Size(120, 40)
         Me.lblWeight.TabIndex = 17
         Me.lblWeight.Text = "-----"
         Me.lblWeight.TextAlign = System.Drawing.ContentAlignment.BottomCenter
