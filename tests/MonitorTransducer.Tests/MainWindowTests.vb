@@ -283,6 +283,41 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub GuelphCampaignReadsEachCentimetreFindsSteadyStateAndSaveWritesItsFile()
+        GlobalVars.GuelphLocationsPath = Path.Combine(Path.GetTempPath(), "Locations" & Guid.NewGuid().ToString("N")) & "\"
+        Directory.CreateDirectory(GlobalVars.GuelphLocationsPath)
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim location As New clsLocation("", -1) With {.Index = 0, .Name = "EAST FARM", .Description = ""}
+        GlobalVars.Locations.AddLocation(location)
+        location.AddBorehole(New clsBorehole("", -1, "") With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
+                                                                .BHRadius = 3, .BHTemperature = 20, .SoilType = 3})
+        GlobalVars.Settings.Location = "EAST FARM"
+        GlobalVars.Settings.Site = "SITE 1"
+        Dim pressureFile As String = Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt")
+        main.PanelButtonClicked(0, 3)
+        Dim guelph As FormGuelphCampaign = Application.OpenForms.OfType(Of FormGuelphCampaign).Single()
+        Assert.True(Pump(Function() guelph.cbBorehole.SelectedIndex = 0))
+        guelph.tbSSNumIntervals.Text = "8"
+        PrivateButton(guelph, "btnStart").PerformClick()
+        ' The sensor reading rises about 1.1 cm of water (0.016 psi) at a time: one reading each, the level falling steadily.
+        For i As Integer = 1 To 8
+            File.WriteAllText(pressureFile, (2.5 + i * 0.016).ToString(Globalization.CultureInfo.InvariantCulture))
+            Assert.True(Pump(Function() guelph.dgvReadings.RowCount = i + 1))
+        Next
+        Assert.True(Val(guelph.lblKfs.Text) > 0)
+        PrivateButton(guelph, "btnStart").PerformClick()
+        PrivateButton(guelph, "BtnSaveCampaign").PerformClick()
+        Assert.True(Pump(Function() Not guelph.Visible))
+        Dim site As String = GlobalVars.SitePath("EAST FARM", "SITE 1")
+        Dim back As New clsCampaignSingle(site)
+        back.LoadFromText(File.ReadAllText(Directory.GetFiles(site, "*_UserSaved.csv").Single()))
+        Assert.True(back.ReadIsSteadyState)
+        Assert.Equal(9, back.ReadingCount())
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
     Public Sub ShowTooltipsTurnsThePanelTooltipsOnAndOff()
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
