@@ -1,4 +1,5 @@
 ''' <summary>What the build joins: the logging interval, the Guelph locations and sites, the temperature units.</summary>
+<Collection("Monitors")>
 Public Class BuildTests
 
     <Fact>
