@@ -111,11 +111,11 @@ Public Class JobTests
         Assert.Equal(0.5 * 60 * 10, GlobalVars.ConvertKsat(0.5, 1, 2), 6)
     End Sub
 
-    ''' <summary>A campaign of the site folder dir, steady at the rate of fall given, written to its file.</summary>
-    Private Shared Function SteadyCampaign(ByVal dir As String, ByVal head As Integer, ByVal rateOfFall As Double) As clsCampaignSingle
-        Dim c As New clsCampaignSingle(dir) With {.ReadDate = "12/14/2026", .ReadTime = "10:1" & head & ":00", .ReadLocation = "NORTH",
+    ''' <summary>A campaign of the site folder dir, steady at the rate of fall given, saved to its file.</summary>
+    Friend Shared Function SteadyCampaign(ByVal dir As String, ByVal head As Integer, ByVal rateOfFall As Double) As clsCampaignSingle
+        Dim c As New clsCampaignSingle(dir) With {.ReadDate = "12/14/2026", .ReadTime = "10:" & 10 + head & ":00", .ReadLocation = "NORTH",
             .ReadSite = "SITE 1", .HeadHeight = head, .ReservoirArea = 35.22, .BoreholeRadius = 3, .SoilType = 3,
-            .SteadyNumberIntervals = 2, .SteadyFirstReading = 1}
+            .SteadyNumberIntervals = 2, .SteadyFirstReading = 1, .ReadIsSaved = True}
         c.ReadingAdd(New clsReading(#10:15:00 AM#, 40, False))
         Dim r1 As New clsReading(#10:16:00 AM#, 38, False) With {.ReadIntervalTime = 60, .ReadIntervalLevelOfFall = 2}
         Dim r2 As New clsReading(#10:17:00 AM#, 38, True) With {.ReadIntervalTime = 60}

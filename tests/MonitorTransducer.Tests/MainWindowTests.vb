@@ -318,6 +318,51 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ViewCampaignsShowsAStoredCampaignAndADoubleHeadOfTwoIsSaved()
+        GlobalVars.GuelphLocationsPath = Path.Combine(Path.GetTempPath(), "Locations" & Guid.NewGuid().ToString("N")) & "\"
+        Directory.CreateDirectory(GlobalVars.GuelphLocationsPath)
+        Dim locations As New clsLocations(GlobalVars.GuelphLocationsPath)
+        Dim location As New clsLocation("", -1) With {.Index = 0, .Name = "NORTH", .Description = ""}
+        locations.AddLocation(location)
+        location.AddBorehole(New clsBorehole("", -1, "") With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
+                                                                .BHRadius = 3, .BHTemperature = 20, .SoilType = 3})
+        Dim site As String = GlobalVars.SitePath("NORTH", "SITE 1")
+        JobTests.SteadyCampaign(site, 5, 20)
+        JobTests.SteadyCampaign(site, 10, 30)
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        main.PanelButtonClicked(0, 4)
+        Dim view As FormGuelphViewCampaigns = Application.OpenForms.OfType(Of FormGuelphViewCampaigns).Single()
+        Assert.True(Pump(Function() Not view.tmrStartup.Enabled AndAlso view.dgvCampaigns.RowCount = 2))
+        view.dgvCampaigns.CurrentCell = view.dgvCampaigns(0, 1)
+        Assert.Equal(3, view.dgvCampaign1.RowCount)
+        PrivateButton(view, "BtnDoubleHead").PerformClick()
+        For Each row As Integer In {0, 1}
+            view.dgvCampaigns.CurrentCell = view.dgvCampaigns(0, row)
+            PrivateButton(view, "BtnSelectCampaign").PerformClick()
+        Next
+        Assert.Equal("0.75", view.LblKfsDouble.Text)
+        WhenOpen(Of Form)(Sub(message) message.Close(), "MessageBoxForm")
+        PrivateButton(view, "BtnSaveDouble").PerformClick()
+        Assert.Single(Directory.GetFiles(site, "DoubleHead_*.csv"))
+        view.Close()
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub UnpluggingAMonitorAndPluggingItBackRebuildsThePanels()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim device As String = Directory.GetDirectories(folder).First()
+        Dim unplugged As String = folder & "-unplugged"
+        Directory.Move(device, unplugged)
+        Assert.True(Pump(Function() main.lblStatus.Text = "1 Monitor Transducer found" AndAlso Not GlobalVars.tPanels(1).Visible))
+        Directory.Move(unplugged, device)
+        Assert.True(Pump(Function() main.lblStatus.Text = "2 Monitor Transducers found" AndAlso GlobalVars.tPanels(1).Visible))
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
     Public Sub ShowTooltipsTurnsThePanelTooltipsOnAndOff()
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
