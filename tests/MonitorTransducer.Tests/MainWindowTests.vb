@@ -282,16 +282,23 @@ Public Class MainWindowTests
         CloseMainWindow(main)
     End Sub
 
-    <Fact>
-    Public Sub GuelphCampaignReadsEachCentimetreFindsSteadyStateAndSaveWritesItsFile()
+    ''' <summary>A new Guelph locations folder with the location named and its SITE 1 (radius 3 cm, 20 °C, soil category 3); returns the site's folder.</summary>
+    Private Shared Function NewLocationAndSite(ByVal name As String) As String
         GlobalVars.GuelphLocationsPath = Path.Combine(Path.GetTempPath(), "Locations" & Guid.NewGuid().ToString("N")) & "\"
         Directory.CreateDirectory(GlobalVars.GuelphLocationsPath)
-        Dim folder As String = Nothing
-        Dim main As Form_Main = StartMainWindow(folder)
-        Dim location As New clsLocation("", -1) With {.Index = 0, .Name = "EAST FARM", .Description = ""}
-        GlobalVars.Locations.AddLocation(location)
+        Dim locations As New clsLocations(GlobalVars.GuelphLocationsPath)
+        Dim location As New clsLocation("", -1) With {.Index = 0, .Name = name, .Description = ""}
+        locations.AddLocation(location)
         location.AddBorehole(New clsBorehole("", -1, "") With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
                                                                 .BHRadius = 3, .BHTemperature = 20, .SoilType = 3})
+        Return GlobalVars.SitePath(name, "SITE 1")
+    End Function
+
+    <Fact>
+    Public Sub GuelphCampaignReadsEachCentimetreFindsSteadyStateAndSaveWritesItsFile()
+        Dim site As String = NewLocationAndSite("EAST FARM")
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
         GlobalVars.Settings.Location = "EAST FARM"
         GlobalVars.Settings.Site = "SITE 1"
         Dim pressureFile As String = Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt")
@@ -309,7 +316,6 @@ Public Class MainWindowTests
         PrivateButton(guelph, "btnStart").PerformClick()
         PrivateButton(guelph, "BtnSaveCampaign").PerformClick()
         Assert.True(Pump(Function() Not guelph.Visible))
-        Dim site As String = GlobalVars.SitePath("EAST FARM", "SITE 1")
         Dim back As New clsCampaignSingle(site)
         back.LoadFromText(File.ReadAllText(Directory.GetFiles(site, "*_UserSaved.csv").Single()))
         Assert.True(back.ReadIsSteadyState)
@@ -319,14 +325,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ViewCampaignsShowsAStoredCampaignAndADoubleHeadOfTwoIsSaved()
-        GlobalVars.GuelphLocationsPath = Path.Combine(Path.GetTempPath(), "Locations" & Guid.NewGuid().ToString("N")) & "\"
-        Directory.CreateDirectory(GlobalVars.GuelphLocationsPath)
-        Dim locations As New clsLocations(GlobalVars.GuelphLocationsPath)
-        Dim location As New clsLocation("", -1) With {.Index = 0, .Name = "NORTH", .Description = ""}
-        locations.AddLocation(location)
-        location.AddBorehole(New clsBorehole("", -1, "") With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
-                                                                .BHRadius = 3, .BHTemperature = 20, .SoilType = 3})
-        Dim site As String = GlobalVars.SitePath("NORTH", "SITE 1")
+        Dim site As String = NewLocationAndSite("NORTH")
         JobTests.SteadyCampaign(site, 5, 20)
         JobTests.SteadyCampaign(site, 10, 30)
         Dim folder As String = Nothing
