@@ -125,7 +125,7 @@ Public Class DeviceCommunication
             Next
             ' Each cycle makes four passes over all devices, two pressure passes and then two
             ' temperature passes, and sleeps TimingLoopDelay after each pass.
-            For readMode As Integer = 1 To 4
+            For readMode As Integer = 1 To TimingLoopCount
                 For i = 0 To deviceCount - 1
                     Call ProcessCurrentTransducer(i, readMode)
                 Next
@@ -221,7 +221,7 @@ Public Class DeviceCommunication
             Return False
         End If
 
-        If indx = 0 Then
+        If indx = 0 And byte0Filter = &H1F Then
             ' The raw bytes of the first device are captured here, before the masking and division
             ' below change ucToReceive in place.
             currentTransducer.TransPressureBytes = String.Join(" ", Array.ConvertAll(ucToReceive, New Converter(Of Byte, String)(Function(b) b.ToString())))

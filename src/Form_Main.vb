@@ -207,13 +207,13 @@ Public Class Form_Main
             ' re-read afterwards because the dialog can change them.
             Dim f As New FormCalibration
             f.ShowDialog()
-            For i = 0 To DeviceCount
+            For i = 0 To DeviceCount - 1
                 tPanels(i).lblDeviceName.Text = "Monitor: " & transdcrs(i).Name
                 tPanels(i).lblSerialNumber.Text = "Serial #" & transdcrs(i).SerialNum
                 tPanels(i).tmrInfo.Enabled = True
             Next
         Else
-            For i = 0 To DeviceCount
+            For i = 0 To DeviceCount - 1
                 Dim t As Transducer = transdcrs(i)
                 ' AdjPrsrA is shifted by the present calibrated reading. A monitor reading 0.3 has
                 ' 0.3 taken from AdjPrsrA.

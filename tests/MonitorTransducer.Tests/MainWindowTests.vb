@@ -1,3 +1,4 @@
+Imports Microsoft.Office.Interop
 Imports System.Linq
 Imports System.Threading
 Imports System.Windows.Forms
@@ -184,11 +185,8 @@ Public Class MainWindowTests
         CloseMainWindow(main)
     End Sub
 
-    <Fact>
-    Public Sub CalibrationFitsTheFivePointsAndIsSavedOnTheDevices()
-        Dim folder As String = Nothing
-        Dim main As Form_Main = StartMainWindow(folder)
-        Dim serial As String = GlobalVars.transdcrs(0).SerialNum
+    ''' <summary>The setup screen after Calibrate Pressure on five captured points.</summary>
+    Private Shared Function CalibratedScreen(ByVal folder As String) As FormCalibration
         Dim calibration As New FormCalibration
         calibration.Show()
         calibration.tbNegMax.Text = "-10"
@@ -207,6 +205,15 @@ Public Class MainWindowTests
             captures(k).PerformClick()
         Next
         calibration.btnCalibrate.PerformClick()
+        Return calibration
+    End Function
+
+    <Fact>
+    Public Sub CalibrationFitsTheFivePointsAndIsSavedOnTheDevices()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim serial As String = GlobalVars.transdcrs(0).SerialNum
+        Dim calibration As FormCalibration = CalibratedScreen(folder)
         Assert.Equal(-0.1 / 1.02, GlobalVars.transdcrs(0).NewAdjA, 4)
         Assert.Equal(1 / 1.02, GlobalVars.transdcrs(0).NewAdjB, 4)
         Assert.Equal(0, GlobalVars.transdcrs(0).NewAdjC, 6)
@@ -218,6 +225,25 @@ Public Class MainWindowTests
         Assert.Equal(1 / 1.02, back.AdjPrsrB, 4)
         Assert.Equal(10, back.CalibratedPressure(), 2)
         Assert.False(String.IsNullOrEmpty(back.Name))
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub PrintSpecSheetsWritesEachMonitorsModelSerialAndFormula()
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        Dim calibration As FormCalibration = CalibratedScreen(folder)
+        calibration.btnPrint.PerformClick()
+        For Each trans As Transducer In GlobalVars.transdcrs.Take(2)
+            Dim book As Excel.Workbook = New Excel.Application().Workbooks.Open("C:\SEC\Monitor\SpecSheets\SpecSheet" & trans.SerialNum & ".xlsx")
+            Dim data As Excel.Worksheet = book.Worksheets("Data")
+            Assert.Equal(trans.ModelName, data.Cells(2, 3))
+            Assert.Equal(trans.SerialNum, data.Cells(3, 3))
+            Assert.Equal(1 / 1.02, Val(data.Cells(14, 6)), 4)
+            book.Close()
+        Next
+        WhenOpen(Of Form)(Sub(question) question.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick(), "MessageBoxForm")
+        calibration.Close()
         CloseMainWindow(main)
     End Sub
 
