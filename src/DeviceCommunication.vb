@@ -311,7 +311,7 @@ Public Class DeviceCommunication
         currentTransducer.LogPUnit = EpromBuffer(84)
         currentTransducer.LogTUnit = EpromBuffer(85)
         currentTransducer.Frequency = ValidateInteger(EpromBuffer(86), 1, 99, 1)
-        currentTransducer.FreqUnit = ValidateInteger(EpromBuffer(87), 1, 3, 1)
+        currentTransducer.FreqUnit = ValidateInteger(EpromBuffer(87), 1, 4, 1)
         ' Any gain from 1 to 128 passes. Values the Select in ProcessCurrentTransducer does not
         ' list use its Case Else code.
         currentTransducer.Gain = ValidateInteger(EpromBuffer(196), 1, 128, 32)

@@ -41,12 +41,12 @@ Public Class FormPressureLogger
 
         ' Load initial data into tables, text files, etc. when the form loads
         PressureUnit = trans.LogPUnit ' Get logging pressure unit
+        lblPressureUnit.Text = GlobalVars.PressureUnits(PressureUnit) ' Display pressure unit
 
         ' Load always shows the fixed log folder path for this transducer's LogFile name.
         OpenLogFile("C:\SEC\Monitor\Monitor_Log_Files\" & trans.LogFile & ".txt") 'Display log file contents
 
         SetLogStatus(trans.LoggingActive, False) ' Get logging status for this Monitor; update display
-        lblPressureUnit.Text = GlobalVars.PressureUnits(PressureUnit) ' Display pressure unit
 
         ' Enable the timers that do monitor data reading, etc.
         TimerLog.Enabled = True

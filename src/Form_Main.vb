@@ -588,7 +588,7 @@ Public Class Form_Main
         ' index walks up. The next loop walks down the same way.
         If idx > 0 Then
             altPanelIndex = SortOrder(idx - 1)
-            Do While dragPanel.Top < tPanels(altPanelIndex).Top + pnlScroll.Top And tPanels(altPanelIndex).Top >= 0
+            Do While dragPanel.Top < tPanels(altPanelIndex).Top + pnlScroll.Top + PnlMain.Top And tPanels(altPanelIndex).Top >= 0
                 needsResort = True
                 SwapPriorities(dragPanelIndex, altPanelIndex)
                 idx -= 1
@@ -598,7 +598,7 @@ Public Class Form_Main
         End If
         If idx < DeviceCount - 1 Then
             altPanelIndex = SortOrder(idx + 1)
-            Do While dragPanel.Top > tPanels(altPanelIndex).Top + pnlScroll.Top And tPanels(altPanelIndex).Top < pnlScroll.Height
+            Do While dragPanel.Top > tPanels(altPanelIndex).Top + pnlScroll.Top + PnlMain.Top And tPanels(altPanelIndex).Top < pnlScroll.Height
                 needsResort = True
                 SwapPriorities(dragPanelIndex, altPanelIndex)
                 idx += 1
@@ -781,7 +781,7 @@ Public Class Form_Main
 
         ' Modes 2 and above always show unit index 10, whatever the shared unit is.
         If t.Mode < 2 Then
-            tP.lblPressureValue.Text = t.StabilizedPressure(10, PressureUnit)
+            tP.lblPressureValue.Text = t.StabilizedPressure(10, t.LogPUnit)
         Else
             tP.lblPressureValue.Text = t.StabilizedPressure(10, 10)
         End If

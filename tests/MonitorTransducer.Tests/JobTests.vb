@@ -52,6 +52,7 @@ Public Class JobTests
         t.Model = 3
         t.LogPUnit = 3
         t.Gain = 64
+        t.FreqUnit = 4
         t.CalibrationMethod = 2
         t.AdjPrsrA = -0.75
         t.IsChanged = True
@@ -63,6 +64,7 @@ Public Class JobTests
         Assert.Equal("5306PV15", back.ModelName)
         Assert.Equal(3, back.LogPUnit)
         Assert.Equal(64, back.Gain)
+        Assert.Equal(4, back.FreqUnit)
         Assert.Equal(2, back.CalibrationMethod)
         Assert.Equal(0.25, back.CalibratedPressure(), 2)
     End Sub

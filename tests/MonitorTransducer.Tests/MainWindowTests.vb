@@ -73,6 +73,9 @@ Public Class MainWindowTests
                                     End Sub)
         main.PanelButtonClicked(0, 9)
         Assert.Equal("Monitor: Renamed", GlobalVars.tPanels(0).lblDeviceName.Text)
+        ' The panel shows its own Monitor's unit, not the other Monitor's psi.
+        Pump(Function() False, 2)
+        Assert.Equal(GlobalVars.transdcrs(0).StabilizedPressure(10, 3), GlobalVars.tPanels(0).lblPressureValue.Text)
         WhenOpen(Of FormEditDevice)(Sub(settings)
                                         settings.tbxName.Text = "Not kept"
                                         settings.btnCancel.PerformClick()
@@ -110,9 +113,12 @@ Public Class MainWindowTests
         Dim main As Form_Main = StartMainWindow(folder)
         Dim lower As Integer = If(GlobalVars.tPanels(0).displayNumber = 1, 0, 1)
         Dim serial As String = GlobalVars.transdcrs(lower).SerialNum
+        ' Dropped on the form 10 px above the upper panel's top.
+        Dim upper As TransducerPanel = GlobalVars.tPanels(1 - lower)
+        Dim drop As Integer = upper.Top + main.pnlScroll.Top + main.PnlMain.Top - 10 - GlobalVars.tPanels(lower).Top + 10
         main.PanelMouseDown(lower, 10, 10)
-        main.PanelMouseMove(lower, 10, -1000)
-        main.PanelMouseUp(lower, 10, -1000)
+        main.PanelMouseMove(lower, 10, drop)
+        main.PanelMouseUp(lower, 10, drop)
         Assert.Equal(0, GlobalVars.tPanels(lower).displayNumber)
         Assert.True(Pump(Function() Not GlobalVars.transdcrs(0).IsChanged AndAlso Not GlobalVars.transdcrs(1).IsChanged))
         CloseMainWindow(main)
@@ -166,9 +172,11 @@ Public Class MainWindowTests
         Dim trans As Transducer = GlobalVars.transdcrs(0)
         trans.LogFile = "Sched" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Directory.CreateDirectory("C:/SEC/Monitor/Monitor_Log_Files")
-        File.WriteAllText("C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt", "")
+        File.WriteAllText("C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt", "Date,Time,Pressure" & Environment.NewLine)
         main.PanelButtonClicked(0, 1)
         Dim logger As FormPressureLogger = Application.OpenForms.OfType(Of FormPressureLogger).Single()
+        Dim chart As Object = logger.GetType().GetProperty("Chart1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(logger)
+        Assert.Equal("Pressure in " & GlobalVars.PressureUnits(trans.LogPUnit), chart.ChartAreas(0).AxisY.Title)
         Dim start As Date = Now.AddHours(1)
         WhenOpen(Of FormEditLogging)(Sub(setup)
                                          setup.rbSchedule.Checked = True
@@ -378,12 +386,17 @@ Public Class MainWindowTests
     Public Sub UnpluggingAMonitorAndPluggingItBackRebuildsThePanels()
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
-        Dim device As String = Directory.GetDirectories(folder).First()
+        Dim device As String = Path.Combine(folder, GlobalVars.transdcrs(1).MfgSerialNum)
         Dim unplugged As String = folder & "-unplugged"
         Directory.Move(device, unplugged)
         Assert.True(Pump(Function() main.lblStatus.Text = "1 Monitor Transducer found" AndAlso Not GlobalVars.tPanels(1).Visible))
+        ' Zero acts on the attached Monitor alone.
+        main.ToolStripMenuItemZero.PerformClick()
         Directory.Move(unplugged, device)
         Assert.True(Pump(Function() main.lblStatus.Text = "2 Monitor Transducers found" AndAlso GlobalVars.tPanels(1).Visible))
+        Dim replugged As Transducer = GlobalVars.transdcrs.First(Function(t) t.MfgSerialNum = Path.GetFileName(device))
+        Assert.True(Pump(Function() replugged.isLoaded AndAlso replugged.Pressure <> 0 AndAlso Not replugged.IsChanged))
+        Assert.Equal(2.5, replugged.CalibratedPressure(), 2)
         CloseMainWindow(main)
     End Sub
 
