@@ -425,10 +425,10 @@ Partial Class FormPR16Readings
         Me.lblNextReadingValue.BackColor = System.Drawing.SystemColors.ControlLight
         Me.lblNextReadingValue.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblNextReadingValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblNextReadingValue.Location = New System.Drawing.Point(233, 636)
+        Me.lblNextReadingValue.Location = New System.Drawing.Point(233, 631)
         Me.lblNextReadingValue.Margin = New System.Windows.Forms.Padding(0)
         Me.lblNextReadingValue.Name = "lblNextReadingValue"
-        Me.lblNextReadingValue.Size = New System.Drawing.Size(80, 17)
+        Me.lblNextReadingValue.Size = New System.Drawing.Size(80, 22)
         Me.lblNextReadingValue.TabIndex = 19
         Me.lblNextReadingValue.Text = "10"
         Me.lblNextReadingValue.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -438,7 +438,7 @@ Partial Class FormPR16Readings
         '
         Me.lblNextReading.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.lblNextReading.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblNextReading.Location = New System.Drawing.Point(225, 619)
+        Me.lblNextReading.Location = New System.Drawing.Point(225, 614)
         Me.lblNextReading.Name = "lblNextReading"
         Me.lblNextReading.Size = New System.Drawing.Size(100, 17)
         Me.lblNextReading.TabIndex = 828

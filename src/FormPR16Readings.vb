@@ -714,6 +714,7 @@ Public Class FormPR16Readings
             If isFinished Then
                 SetFlowRates(idx)
                 dgvReadings.Rows(idx).DefaultCellStyle.BackColor = Color.LightGreen
+                dgvReadings.Invalidate()
                 lblKsatAsOfDate.Text = "On " + dgvReadings(FLD_READDATE, idx).Value
                 lblKsatAsOfTime.Text = " At " + dgvReadings(FLD_READTIME, idx).Value
                 CalculateKsat()
