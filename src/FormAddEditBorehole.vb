@@ -32,6 +32,10 @@ Public Class FormAddEditBorehole
             If EditBorehole.BHTemperature > 0 And EditBorehole.BHTemperature < 100 Then
                 tbTemperature.Text = CStr(EditBorehole.BHTemperature)
             End If
+            rbSoilType1.Checked = EditBorehole.SoilType = 1
+            rbSoilType2.Checked = EditBorehole.SoilType = 2
+            rbSoilType3.Checked = EditBorehole.SoilType = 3
+            rbSoilType4.Checked = EditBorehole.SoilType = 4
         End If
 
         'Display Borehole information in the form fields.

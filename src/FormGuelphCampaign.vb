@@ -139,7 +139,7 @@ Public Class FormGuelphCampaign
     Private Sub BtnAddSite_Click(sender As Object, e As EventArgs) Handles BtnAddBorehole.Click
         FormAddEditBorehole.IsAddNew = True
         FormAddEditBorehole.ParentLocation = CurrentLocation
-        FormAddEditBorehole.EditBorehole = New clsBorehole("", -1, "")
+        FormAddEditBorehole.EditBorehole = New clsBorehole("", -1, GlobalVars.LocationPath(CurrentLocation.Name))
 
         If FormAddEditBorehole.ShowDialog() = Windows.Forms.DialogResult.OK Then
             GlobalVars.Settings.Site = FormAddEditBorehole.EditBorehole.Name

@@ -42,6 +42,8 @@ Partial Public Class FormGuelphViewCampaigns
     End Sub
 
     Private Sub FormGuelphViewCampaigns_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Only the panel's Double Head button hands this form a Monitor.
+        If trans Is Nothing Then Exit Sub
         'unclick the ViewDouble button for the test panel
         tPanels(panelIndex).BtnGuelphDouble.BackColor = Color.DarkGray
         'set the sensor out of view mode

@@ -397,6 +397,7 @@ Partial Public Class FormGuelphViewCampaigns
         ' This is cleared after reloading, so the next double-head pair builds a fresh
         ' CampaignDouble.
         CampaignDouble = Nothing
+        ClearDoubleResults()
     End Sub
 
 End Class

@@ -76,7 +76,7 @@ Public Class FormLocations
         'POPULATE THE ADD BOREHOLE SCREEN WITH RELEVANT VARIABLES
         FormAddEditBorehole.IsAddNew = True                 '- SET AS ADD-NEW MODE
         FormAddEditBorehole.ParentLocation = CurrentLocation    '- SET THIS BOREHOLE'S PARENT LOCATION
-        FormAddEditBorehole.EditBorehole = New clsBorehole("", -1, "")
+        FormAddEditBorehole.EditBorehole = New clsBorehole("", -1, GlobalVars.LocationPath(CurrentLocation.Name))
 
         'OPEN THE ADD BOREHOLE SCREEN (MODALLY)
         If FormAddEditBorehole.ShowDialog() = Windows.Forms.DialogResult.OK Then

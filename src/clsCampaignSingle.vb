@@ -353,8 +353,8 @@ Public Class clsCampaignSingle
             "Steady State R Squared > " & SteadyR2Percent & " for " & SteadyNumberIntervals & " consecutive readings" & vbCrLf
         Dim SteadyString As String = "(No Steady State Found)" & vbCrLf
         If CampaignIsSteadyState Then
-            SteadyString = "Steady Flow Rate: " & CampaignSteadyFlowRate.ToString("#0") & " ml/min" & vbCrLf & _
-                "Steady Rate of Fall: " & CampaignSteadyRateOfFall.ToString("#0") & " cm/min" & vbCrLf & _
+            SteadyString = "Steady Flow Rate: " & CampaignSteadyFlowRate.ToString("0.0000") & " ml/min" & vbCrLf & _
+                "Steady Rate of Fall: " & CampaignSteadyRateOfFall.ToString("0.0000") & " cm/min" & vbCrLf & _
                 "Kfs: " & GlobalVars.ConvertKsat(CampaignKfs, CampaignKfsUnit1, CampaignKfsUnit2).ToString("0.00") & " " & _
                 CampaignKfsUnitName1 & "/" & CampaignKfsUnitName2 & vbCrLf
         End If

@@ -90,6 +90,9 @@ Public Class clsLocation
                 End Try
                 ' The directory is rebuilt only after the rename succeeds.
                 SetName(value)
+                ' The sites are read again from the renamed folder, so their folders follow it.
+                LocationBoreholes.Clear()
+                LoadBoreholes()
             End If
         End Set
     End Property

@@ -28,7 +28,7 @@ Public Class BuildTests
         loc.Name = "NORTH FIELD"
         loc.Description = "By the barn, east"
         GlobalVars.Locations.AddLocation(loc)
-        Dim site As New clsBorehole("", -1, "")
+        Dim site As New clsBorehole("", -1, GlobalVars.LocationPath(loc.Name))
         site.Index = loc.BoreholeCount
         site.Location = loc
         site.Name = "SITE 1"
@@ -37,14 +37,18 @@ Public Class BuildTests
         site.BHTemperature = 12
         site.SoilType = 3
         loc.AddBorehole(site)
+        ' The renamed location's site is saved in the renamed folder.
+        loc.Name = "SOUTH FIELD"
+        loc(0).BHRadius = 4
+        loc(0).WriteBoreholeInfo()
 
         Dim reread As New clsLocations(dir)
         Assert.Equal(1, reread.LocationCount)
-        Assert.Equal("NORTH FIELD", reread(0).Name)
+        Assert.Equal("SOUTH FIELD", reread(0).Name)
         Assert.Equal("By the barn, east", reread(0).Description)
         Assert.Equal("SITE 1", reread(0)(0).Name)
         Assert.Equal("Wet, sandy", reread(0)(0).Description)
-        Assert.Equal(3, reread(0)(0).BHRadius)
+        Assert.Equal(4, reread(0)(0).BHRadius)
         Assert.Equal(3, reread(0)(0).SoilType)
         Assert.Equal(12, reread(0)(0).BHTemperature)
     End Sub

@@ -138,7 +138,8 @@ Public Class JobTests
     <Fact>
     Public Sub GuelphCampaignFileLoadsBack()
         Dim dir As String = NewSiteFolder()
-        Dim c As clsCampaignSingle = SteadyCampaign(dir, 5, 2)
+        ' Slower than 0.5 cm/min, the steady rates are kept to their decimals.
+        Dim c As clsCampaignSingle = SteadyCampaign(dir, 5, 0.45)
 
         Dim back As New clsCampaignSingle(dir)
         back.LoadFromText(c.GetFileContents())
@@ -149,8 +150,8 @@ Public Class JobTests
         Assert.Equal(35.22, back.ReservoirArea, 6)
         Assert.Equal(3, back.BoreholeRadius)
         Assert.True(back.ReadIsSteadyState)
-        Assert.Equal(Math.Round(2 * 35.22), back.SteadyFlowRate, 6)
-        Assert.True(back.Kfs > 0)
+        Assert.Equal(0.45 * 35.22, back.SteadyFlowRate, 4)
+        Assert.Equal(c.Kfs, back.Kfs, 6)
         Assert.Equal(3, back.ReadingCount())
         Assert.True(back.Reading(1).ReadValid)
         Assert.False(back.Reading(2).ReadValid)

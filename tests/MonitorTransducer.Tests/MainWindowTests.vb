@@ -50,9 +50,14 @@ Public Class MainWindowTests
         fill.Start()
     End Sub
 
+    ''' <summary>A control that the designer made private.</summary>
+    Private Shared Function PrivateControl(ByVal form As Form, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+    End Function
+
     ''' <summary>A button that the designer made private.</summary>
     Private Shared Function PrivateButton(ByVal form As Form, ByVal name As String) As Button
-        Return form.GetType().GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+        Return PrivateControl(form, name)
     End Function
 
     Private Shared Sub CloseMainWindow(ByVal main As Form_Main)
@@ -175,8 +180,7 @@ Public Class MainWindowTests
         File.WriteAllText("C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt", "Date,Time,Pressure" & Environment.NewLine)
         main.PanelButtonClicked(0, 1)
         Dim logger As FormPressureLogger = Application.OpenForms.OfType(Of FormPressureLogger).Single()
-        Dim chart As Object = logger.GetType().GetProperty("Chart1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(logger)
-        Assert.Equal("Pressure in " & GlobalVars.PressureUnits(trans.LogPUnit), chart.ChartAreas(0).AxisY.Title)
+        Assert.Equal("Pressure in " & GlobalVars.PressureUnits(trans.LogPUnit), PrivateControl(logger, "Chart1").ChartAreas(0).AxisY.Title)
         Dim start As Date = Now.AddHours(1)
         WhenOpen(Of FormEditLogging)(Sub(setup)
                                          setup.rbSchedule.Checked = True
@@ -323,7 +327,7 @@ Public Class MainWindowTests
         Dim locations As New clsLocations(GlobalVars.GuelphLocationsPath)
         Dim location As New clsLocation("", -1) With {.Index = 0, .Name = name, .Description = ""}
         locations.AddLocation(location)
-        location.AddBorehole(New clsBorehole("", -1, "") With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
+        location.AddBorehole(New clsBorehole("", -1, GlobalVars.LocationPath(name)) With {.Index = 0, .Location = location, .Name = "SITE 1", .Description = "",
                                                                 .BHRadius = 3, .BHTemperature = 20, .SoilType = 3})
         Return GlobalVars.SitePath(name, "SITE 1")
     End Function
@@ -378,7 +382,51 @@ Public Class MainWindowTests
         WhenOpen(Of Form)(Sub(message) message.Close(), "MessageBoxForm")
         PrivateButton(view, "BtnSaveDouble").PerformClick()
         Assert.Single(Directory.GetFiles(site, "DoubleHead_*.csv"))
+        PrivateButton(view, "BtnViewCampaigns").PerformClick()
+        Assert.False(PrivateButton(view, "BtnSaveDouble").Enabled)
         view.Close()
+        CloseMainWindow(main)
+    End Sub
+
+    <Fact>
+    Public Sub LocationsScreenAddsASiteInItsLocationEditsOneAndViewsCampaigns()
+        JobTests.SteadyCampaign(NewLocationAndSite("WEST"), 5, 20)
+        Dim folder As String = Nothing
+        Dim main As Form_Main = StartMainWindow(folder)
+        GlobalVars.Settings.Location = "WEST"
+        main.PanelButtonClicked(0, 3)
+        Dim guelph As FormGuelphCampaign = Application.OpenForms.OfType(Of FormGuelphCampaign).Single()
+        Dim soilShown As Boolean = False
+        Dim viewClosed As Boolean = False
+        WhenOpen(Of FormLocations)(Sub(locations)
+                                       locations.cbLocations.SelectedIndex = 0
+                                       WhenOpen(Of FormAddEditBorehole)(Sub(add)
+                                                                            add.tbName.Text = "PIT A"
+                                                                            PrivateControl(add, "rbSoilType1").Checked = True
+                                                                            add.BtnSave.PerformClick()
+                                                                        End Sub)
+                                       locations.BtnAddBorehole.PerformClick()
+                                       locations.cbBoreholes.SelectedIndex = locations.cbBoreholes.FindStringExact("SITE 1")
+                                       WhenOpen(Of FormAddEditBorehole)(Sub(edit)
+                                                                            soilShown = PrivateControl(edit, "rbSoilType3").Checked
+                                                                            edit.BtnCancel.PerformClick()
+                                                                        End Sub)
+                                       locations.BtnEditBorehole.PerformClick()
+                                       ' A close that fails leaves the dialog open: it is hidden, so the test goes on.
+                                       WhenOpen(Of FormGuelphViewCampaigns)(Sub(view)
+                                                                                view.Close()
+                                                                                viewClosed = Not view.Visible
+                                                                                view.Hide()
+                                                                            End Sub)
+                                       locations.BtnViewCampaigns.PerformClick()
+                                       locations.Close()
+                                   End Sub)
+        guelph.LocationsToolStripMenuItem.PerformClick()
+        Assert.True(viewClosed)
+        Assert.True(soilShown)
+        Assert.True(Directory.Exists(GlobalVars.SitePath("WEST", "PIT A")))
+        Assert.False(Directory.Exists("PIT A"))
+        guelph.Close()
         CloseMainWindow(main)
     End Sub
 
