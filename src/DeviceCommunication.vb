@@ -123,8 +123,8 @@ Public Class DeviceCommunication
                     'no transducer in this slot
                 End If
             Next
-            ' Each cycle makes four passes over all devices, two pressure passes and then two
-            ' temperature passes, and sleeps TimingLoopDelay after each pass.
+            ' Each cycle makes TimingLoopCount passes over all devices, two pressure passes and then,
+            ' at a count of 4, two temperature passes, and sleeps TimingLoopDelay after each pass.
             For readMode As Integer = 1 To TimingLoopCount
                 For i = 0 To deviceCount - 1
                     Call ProcessCurrentTransducer(i, readMode)
