@@ -25,7 +25,7 @@ Public Class DeviceCommunication
     Private EpromBuffer(255) As Integer
     Private isReset As Boolean = False
 
-    Private mcpHandle(10) As IntPtr
+    Private mcpHandle(19) As IntPtr
 
     Private sysPath As Text.StringBuilder
 
@@ -58,9 +58,11 @@ Public Class DeviceCommunication
             If (deviceCount > 20) Then
                 deviceCount = 20
             End If
-            ' Any change in count closes every handle and reopens all devices by index, so
-            ' transdcrs(i) and mcpHandle(i) describe the same device after a rebuild.
-            If deviceCount <> prevDevCount Then 'if devices were added or subtracted
+            ' Any change in count, or a transfer that lost its device, closes every handle and
+            ' reopens all devices by index, so transdcrs(i) and mcpHandle(i) describe the same
+            ' device after a rebuild.
+            If deviceCount <> prevDevCount Or needInitialization Then 'if devices were added or subtracted
+                needInitialization = False
                 CloseAll()
                 For i = 0 To 19
                     ' The previous list is parked in slots 21 to 40 so reconnected devices can be
@@ -153,7 +155,7 @@ Public Class DeviceCommunication
 
         ' Handles are reset to Nothing so a value from an earlier enumeration cannot match a
         ' transducer's FileHandle.
-        For i = 0 To 10
+        For i = 0 To 19
             MCP2210.M_Mcp2210_Close(mcpHandle(i))
             mcpHandle(i) = Nothing
         Next
@@ -214,7 +216,8 @@ Public Class DeviceCommunication
     Private Function SendReceive(ByVal indx As Integer, ByVal byte0Filter As Integer)
         Dim ret As Integer
         ret = MCP2210.M_Mcp2210_xferSpiData(mcpHandle(indx), ucToSend, ucToReceive, speed, txSize, 2)
-        ' Every handle is closed, not just this one, and no reading is stored.
+        ' Every handle is closed, not just this one, and no reading is stored. The next pass of
+        ' MainLoop reopens them all.
         If ret = -30 Then
             CloseAll()
             needInitialization = True
@@ -228,7 +231,7 @@ Public Class DeviceCommunication
             currentTransducer.TransPressureBits = String.Join(" ", Array.ConvertAll(ucToReceive, New Converter(Of Byte, String)(Function(b As Byte) Convert.ToString(b, 2).PadLeft(8, "0"c))))
         End If
 
-        ucToReceive(2) = ucToReceive(2) / 16
+        ucToReceive(2) = ucToReceive(2) \ 16
         ucToReceive(0) = ucToReceive(0) And byte0Filter
         ' The reading is byte0 (masked) * 4096 + byte1 * 16 + byte2 / 16. For received bytes &H01,
         ' &H23, &H40 that is 4096 + 560 + 4 = 4660 (&H1234). The &H1F mask keeps five bits of the
@@ -316,6 +319,8 @@ Public Class DeviceCommunication
         ' list use its Case Else code.
         currentTransducer.Gain = ValidateInteger(EpromBuffer(196), 1, 128, 32)
         currentTransducer.LogFile = ReadEEPromString(89, 8)
+        currentTransducer.SteadyStatePercent = EpromBuffer(98)
+        currentTransducer.SteadyStateConsecutive = EpromBuffer(99)
 
         'Read and map constant head
         ReDim Reservoir(8), SampleDiameter(8), SampleLength(8), HeadHeight(8), AirLineDiameter(8), FlowRateCF(8)
@@ -570,7 +575,7 @@ Public Class DeviceCommunication
         Dim valSecond As String = EpromBuffer(indx + 5).ToString("D2")
         Dim retDateTime As Date
         Try
-            retDateTime = CDate(valDay + "/" + valMonth + "/20" + valString + " " + valHour + ":" + valMinute + ":" + valSecond)
+            retDateTime = Date.ParseExact(valDay + "/" + valMonth + "/20" + valString + " " + valHour + ":" + valMinute + ":" + valSecond, "MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             retDateTime = Nothing
         End Try

@@ -35,16 +35,34 @@ Public Class JobTests
 
     <Fact>
     Public Sub StartFindsTheMonitorsAndReadsTheirPressure()
-        Dim folder As String = NewDevices("2.5", "-1.25")
-        Assert.True(RunDevices(folder, Function() GlobalVars.deviceCount = 2 AndAlso GlobalVars.transdcrs(1).isLoaded AndAlso GlobalVars.transdcrs(1).Pressure <> 0))
+        ' Twelve Monitors, more than eleven handles.
+        Dim folder As String = NewDevices("2.5", "-1.25", "1", "1", "1", "1", "1", "1", "1", "1", "1", "1")
+        Assert.True(RunDevices(folder, Function() GlobalVars.deviceCount = 12 AndAlso GlobalVars.transdcrs(11).isLoaded AndAlso GlobalVars.transdcrs(11).Pressure <> 0))
         Assert.Equal("SN0", GlobalVars.transdcrs(0).MfgSerialNum)
         Assert.Equal(2.5, GlobalVars.transdcrs(0).CalibratedPressure(), 3)
         Assert.Equal(-1.25, GlobalVars.transdcrs(1).CalibratedPressure(), 3)
+        ' A transfer that fails on a Monitor still counted reopens it, and its readings go on.
+        Dim first As Transducer = GlobalVars.transdcrs(0)
+        Dim oldHandle As IntPtr = first.FileHandle
+        Dim closed As Boolean = False
+        Assert.True(RunDevices(folder, Function()
+                                           If Not closed AndAlso first.FileHandle <> oldHandle Then
+                                               closed = True
+                                               mcp2210_dll_m.MCP2210.M_Mcp2210_Close(first.FileHandle)
+                                               File.WriteAllText(Path.Combine(folder, "SN0", "pressure.txt"), "3")
+                                           End If
+                                           Return closed AndAlso Math.Abs(first.CalibratedPressure() - 3) < 0.001
+                                       End Function, False))
     End Sub
 
     <Fact>
     Public Sub SettingsAndZeroAreSavedOnTheDeviceAndReadBack()
         Dim folder As String = NewDevices("1.0")
+        ' Steady-state values that another program put on the EEPROM are kept.
+        Dim image(255) As Byte
+        image(98) = 90
+        image(99) = 3
+        File.WriteAllBytes(Path.Combine(folder, "SN0", "eeprom.bin"), image)
         Assert.True(RunDevices(folder, Function() GlobalVars.transdcrs(0).isLoaded))
         Dim t As Transducer = GlobalVars.transdcrs(0)
         t.Name = "Tank One"
@@ -55,10 +73,19 @@ Public Class JobTests
         t.FreqUnit = 4
         t.CalibrationMethod = 2
         t.AdjPrsrA = -0.75
+        t.StartDate = #12/3/2026 10:00:00 AM#
         t.IsChanged = True
-        Assert.True(RunDevices(folder, Function() File.Exists(Path.Combine(folder, "SN0", "eeprom.bin")) AndAlso Not t.IsChanged, False))
-        Assert.True(RunDevices(folder, Function() GlobalVars.transdcrs(0).isLoaded AndAlso GlobalVars.transdcrs(0).Pressure <> 0))
+        Assert.True(RunDevices(folder, Function() Not t.IsChanged, False))
+        Assert.Equal(90, CInt(File.ReadAllBytes(Path.Combine(folder, "SN0", "eeprom.bin"))(98)))
+        ' Read back under a day-first regional setting.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.True(RunDevices(folder, Function() GlobalVars.transdcrs(0).isLoaded AndAlso GlobalVars.transdcrs(0).Pressure <> 0))
+        Finally
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = Nothing
+        End Try
         Dim back As Transducer = GlobalVars.transdcrs(0)
+        Assert.Equal(#12/3/2026 10:00:00 AM#, back.StartDate)
         Assert.Equal("Tank One", back.Name)
         Assert.Equal("T100", back.SerialNum)
         Assert.Equal("5306PV15", back.ModelName)
