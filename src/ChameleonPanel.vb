@@ -45,7 +45,7 @@ Public Class ChameleonPanel
     ''' e.X and e.Y are relative to whichever control raised the event, not to pnlMouse, so the same
     ''' screen point gives different values over different labels.
     ''' </summary>
-    Private Sub pnlMouse_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlMouse.MouseDown, lblDeviceName.MouseDown, lblSerialNumber.MouseDown, lblLoggingStatus.MouseDown, lblPressureUnit.MouseDown, lblPressure.MouseDown, lblPressureValue.MouseDown, lblFlowRate.MouseDown, lblFlowRateValue.MouseDown, lblFlowRateUnit.MouseDown, lblFlowRateUnit.MouseDown
+    Private Sub pnlMouse_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlMouse.MouseDown, lblDeviceName.MouseDown, lblSerialNumber.MouseDown, lblLoggingStatus.MouseDown, lblPressureUnit.MouseDown, lblPressure.MouseDown, lblPressureValue.MouseDown, lblFlowRate.MouseDown, lblFlowRateValue.MouseDown, lblFlowRateUnit.MouseDown
         ' pass this info up to the parent form
         myParentForm.PanelMouseDown(panelIndex, e.X, e.Y)
     End Sub

@@ -356,7 +356,7 @@ Public Class FormCalibration
                 ' quit.
                 Try
                     ' Save the new workbook 
-                    xlWorkBook.SaveAs("C:\SEC\Monitor\SpecSheets\SpecSheet" + dgvMonitors.Item(DGVColSNum, dev).Value + ".xlsx")
+                    xlWorkBook.SaveAs("C:\SEC\Monitor\SpecSheets\SpecSheet" & dgvMonitors.Item(DGVColSNum, dev).Value & ".xlsx")
 
                     'Set the X-Y Graph
                     xlWorkSheet = xlWorkBook.Worksheets("SpecSheet")
@@ -368,8 +368,8 @@ Public Class FormCalibration
                 End Try
 
                 xlWorkBook.Close()
-                xlApp.Quit()
             End If
+            xlApp.Quit()
         Next
 
     End Sub

@@ -183,7 +183,7 @@ Public Class FormGraph
                 Dim Y As Integer = CInt((yScaleMax - (graphPpts(iSrc, iPrevSrc) * PressureT)) / yScale)      'PRESSURE
                 Do Until X <= -xPixelsPerSecond
                     iPrevSrc = iPrevSrc - 1
-                    If iPrevSrc < 0 Then iPrevSrc = iPrevSrc + Me.graphPtsArrayMax  '1 MORE THAN DISPLAY PTS, Sample = 5 sec
+                    If iPrevSrc < 0 Then iPrevSrc = iPrevSrc + Me.graphPtsArrayMax + 1 '1 MORE THAN DISPLAY PTS, Sample = 5 sec
                     iPreviousY = Y
                     Y = CInt((yScaleMax - (graphPpts(iSrc, iPrevSrc) * PressureT)) / yScale)      'PRESSURE
                     Dim iX As Integer = CInt(X)
@@ -196,6 +196,7 @@ Public Class FormGraph
                     End If
                     X = X - xPixelsPerSecond
                 Loop
+                myPen.Dispose()
             End If
         Next
     End Sub

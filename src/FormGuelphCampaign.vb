@@ -521,10 +521,10 @@ Public Class FormGuelphCampaign
 
     Private Sub AddReadingToDGV(NewRead As clsReading)
         Dim row As Integer = dgvReadings.Rows.Count
-        ' PadRight pads to a total length, not a count of decimals. "#,##0." is 6 characters, so a
-        ' setting of 8 gives "#,##0.00" (two decimals), and 6 or less gives no decimals.
-        Dim Measurement1 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsLevel, "0"c)
-        Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate, "0"c)
+        ' PadRight pads to a total length, and "#,##0." is 6 characters, so a setting of 2 gives
+        ' "#,##0.00" (two decimals), and 0 gives no decimals.
+        Dim Measurement1 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsLevel + 6, "0"c)
+        Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
 
         dgvReadings.Rows.Add()
 
@@ -752,7 +752,7 @@ Public Class FormGuelphCampaign
         ' Write results to display if needed
         If IsSteadyState Then
 
-            Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate, "0"c)
+            Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
             ' The displayed flow rate is read back from trans after temperature and flow rate are
             ' set on it, so these two assignments must come first.
             trans.PR16Temperature = CurrentSite.BHTemperature

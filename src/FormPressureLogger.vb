@@ -271,6 +271,7 @@ Public Class FormPressureLogger
             MessageBox.Show("This Monitor Transducer is no longer connected. Click OK to close this form.", _
                             "Monitor Not Found", MessageBoxButtons.OK)
             Me.Close()
+            Exit Sub
         Else
             ' read a new average pressure sample
             Dim pressure As Double = CDbl(trans.StabilizedPressure(5, PressureUnit))
@@ -313,7 +314,7 @@ Public Class FormPressureLogger
     Public Sub LoadData()
         'Load data into the readings table and graph for the current log file
 
-        Dim objReader As System.IO.StreamReader    'File to be read
+        Dim objReader As System.IO.StreamReader = Nothing    'File to be read
         Dim Pressure As Double   ' Read pressure value to be displayed
         Dim sLogPressureUnit As String
         Dim i As Integer
@@ -373,8 +374,8 @@ Public Class FormPressureLogger
                         dgvReadings(FLD_SERNUMBR, row).Value = fields(FLD_SERNUMBR)
                         ' The date is everything before the first space and the time is everything
                         ' after it. A field with no space makes IndexOf return -1. Substring then
-                        ' throws, the outer Catch ends the load, and rows already added stay in
-                        ' place.
+                        ' throws, the outer Catch closes the file and ends the load, and rows
+                        ' already added stay in place.
                         dgvReadings(FLD_DATETIME, row).Value = fields(FLD_DATETIME).Substring(0, fields(FLD_DATETIME).IndexOf(" "))
                         dgvReadings(FLD_DATETIME + 1, row).Value = fields(FLD_DATETIME).Substring(fields(FLD_DATETIME).IndexOf(" ") + 1)
                         dgvReadings(FLD_PRSRUNIT + 1, row).Value = sLogPressureUnit
@@ -421,6 +422,7 @@ Public Class FormPressureLogger
                 End If
             End If
         Catch ex
+            If objReader IsNot Nothing Then objReader.Close()
             'Read error occurs only once
             If Not ErrorMsgShown Then
                 ErrorMsgShown = True

@@ -232,6 +232,7 @@ Public Class FormReadings
 
     Public Sub LoadData(ByVal PutTransAtTopOfList As Boolean)
         Dim strDevice As String
+        Dim sr As StreamReader = Nothing
         ' A rebuild makes the transducer the selected monitor; otherwise the combo's current text
         ' decides which readings load.
         If LoadMonitorDropDown Then
@@ -258,7 +259,7 @@ Public Class FormReadings
             If logFileName = "" Then Exit Sub
 
             If File.Exists(logFileName) Then
-                Dim sr As StreamReader = New StreamReader(logFileName)
+                sr = New StreamReader(logFileName)
                 row = 0
                 Dim device, pressureString, tempString, fullPressureUnit, fullTempUnit As String
                 Dim pressureVal, tempVal As Double
@@ -366,6 +367,7 @@ Public Class FormReadings
                 End If
             End If
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             If Not ErrorMsgShown Then
                 ErrorMsgShown = True
                 MessageBox.Show("Unable to read the logging file for this Monitor Transducer." & Environment.NewLine & ex.Message, "Error Reading File", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -378,6 +380,8 @@ Public Class FormReadings
         Chart1.Series(0).Enabled = cbxPressure.Checked
         Chart1.Visible = True
         lblLoading.Visible = False
+        ' A rebuilt list selects the transducer, so a later unit change reloads its readings.
+        If LoadMonitorDropDown Then cboDevice.SelectedIndex = 0
     End Sub
 
     Private Sub ParseFields()

@@ -454,6 +454,10 @@ Public Class Form_Main
                 tPanels(panelIndex).BtnGuelph.BackColor = Color.DarkGray
                 tPanels(panelIndex).BtnGuelphDouble.BackColor = Color.DarkGray
                 tPanels(panelIndex).BtnPR16.BackColor = Color.DarkGray
+                ' The panel's button set the Monitor's mode; back in mode 0 it displays and logs
+                ' as before.
+                CurrentTransducer.Mode = 0
+                TimerMainDisplay.Enabled = True
                 Exit Sub
             End If
             If buttonClicked = 2 Or buttonClicked = 3 Or buttonClicked = 4 Then

@@ -73,7 +73,7 @@ Public Class GlobalVars
         If unitName.IndexOf("kgf/cm") >= 0 Then Return "kgf/cm" & Chr(178)
         If unitName.IndexOf("mmhg") >= 0 Then Return "mmHg"
         If unitName.IndexOf("inhg") >= 0 Then Return "inHg"
-        If unitName.IndexOf("mh2o") >= 0 Then Return "mH2O"
+        If unitName.IndexOf("cmh2o") >= 0 Then Return "cmH2O"
         ' Empty or unrecognised names end here as psi.
         Return "psi"
     End Function

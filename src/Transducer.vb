@@ -1081,9 +1081,9 @@ Partial Public Class Transducer
             FormatStr = "0.0"
         End If
         If PressureUnit = 11 Then
-            ' PadRight sets the total width, not the number of decimals. "0." is two characters,
-            ' so DecimalsPressure = 4 gives "0.00", and any value of 2 or less leaves "0.".
-            FormatStr = "0.".PadRight(GlobalVars.Settings.DecimalsPressure, "0"c)
+            ' PadRight sets the total width, and "0." is two characters, so DecimalsPressure = 2
+            ' gives "0.00" and 0 leaves "0.".
+            FormatStr = "0.".PadRight(GlobalVars.Settings.DecimalsPressure + 2, "0"c)
 
         End If
         Return PressureVal.ToString(FormatStr)
@@ -1211,8 +1211,8 @@ Partial Public Class Transducer
         Dim s As String
         Try
             s = "Pressure (PSI)" & vbCrLf
-            ' The loop is inclusive of BurnInIndex.
-            For i As Integer = 0 To BurnInIndex
+            ' BurnInIndex is the next slot to fill, so the loop stops before it.
+            For i As Integer = 0 To BurnInIndex - 1
                 s = s & burnInP(i).ToString() & vbCrLf
             Next
             My.Computer.FileSystem.WriteAllText(f, s, False)

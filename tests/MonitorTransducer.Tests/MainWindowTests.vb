@@ -161,6 +161,11 @@ Public Class MainWindowTests
         main.ToolStripMenuItemStartLogging.PerformClick()
         Assert.True(GlobalVars.transdcrs(0).LoggingActive And GlobalVars.transdcrs(1).LoggingActive)
         Assert.Equal("Logging is ON", GlobalVars.tPanels(1).lblLoggingStatus.Text)
+        ' PR16 is refused while logging, and the panels go on showing readings.
+        WhenOpen(Of Form)(Sub(message) message.Close(), "MessageBoxForm")
+        GlobalVars.tPanels(0).BtnPR16.PerformClick()
+        File.WriteAllText(Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt"), "3.75")
+        Assert.True(Pump(Function() GlobalVars.tPanels(0).lblPressureValue.Text = "3.75"))
         main.ToolStripMenuItemStopLogging.PerformClick()
         Assert.False(GlobalVars.transdcrs(0).LoggingActive Or GlobalVars.transdcrs(1).LoggingActive)
         GlobalVars.transdcrs(1).LogFile = ""
@@ -177,10 +182,18 @@ Public Class MainWindowTests
         Dim trans As Transducer = GlobalVars.transdcrs(0)
         trans.LogFile = "Sched" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Directory.CreateDirectory("C:/SEC/Monitor/Monitor_Log_Files")
-        File.WriteAllText("C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt", "Date,Time,Pressure" & Environment.NewLine)
+        Dim logFile As String = "C:/SEC/Monitor/Monitor_Log_Files/" & trans.LogFile & ".txt"
+        ' A reading in cmH2O, then a line whose date has no time, which ends the load.
+        File.WriteAllText(logFile, "Date,Time,Pressure" & Environment.NewLine & trans.Name & ", " & trans.SerialNum & ", 12/15/2026 10:00:00, 70.31, cmH2O" &
+                          Environment.NewLine & trans.Name & ", " & trans.SerialNum & ", 12/15/2026, 1.00, psi" & Environment.NewLine)
+        WhenOpen(Of Form)(Sub(message) message.Close(), "MessageBoxForm")
         main.PanelButtonClicked(0, 1)
         Dim logger As FormPressureLogger = Application.OpenForms.OfType(Of FormPressureLogger).Single()
         Assert.Equal("Pressure in " & GlobalVars.PressureUnits(trans.LogPUnit), PrivateControl(logger, "Chart1").ChartAreas(0).AxisY.Title)
+        Assert.Equal("cmH2O", logger.dgvReadings(5, 0).Value)
+        Assert.Equal(1, PrivateControl(logger, "Chart1").Series(0).Points(0).YValues(0), 3)
+        ' The log is not left open, so readings can still be appended.
+        File.AppendAllText(logFile, "")
         Dim start As Date = Now.AddHours(1)
         WhenOpen(Of FormEditLogging)(Sub(setup)
                                          setup.rbSchedule.Checked = True
@@ -193,7 +206,11 @@ Public Class MainWindowTests
         Assert.False(trans.LoggingManual)
         Assert.Equal(start.ToString(), trans.StartDate.ToString())
         Assert.StartsWith("Logging scheduled for", logger.lblLoggingStatus.Text)
-        logger.Close()
+        ' Unplugged: the screen says so once and closes.
+        WhenOpen(Of Form)(Sub(message) message.Close(), "MessageBoxForm")
+        trans.status = 0
+        Assert.True(Pump(Function() logger.IsDisposed))
+        Assert.False(logger.tmrMonitor.Enabled)
         CloseMainWindow(main)
     End Sub
 
@@ -245,12 +262,14 @@ Public Class MainWindowTests
         Dim folder As String = Nothing
         Dim main As Form_Main = StartMainWindow(folder)
         Dim calibration As FormCalibration = CalibratedScreen(folder)
+        calibration.tbSerialNumber.Text = "5000"
+        calibration.btnSetSerialNumbers.PerformClick()
         calibration.btnPrint.PerformClick()
         For Each trans As Transducer In GlobalVars.transdcrs.Take(2)
             Dim book As Excel.Workbook = New Excel.Application().Workbooks.Open("C:\SEC\Monitor\SpecSheets\SpecSheet" & trans.SerialNum & ".xlsx")
             Dim data As Excel.Worksheet = book.Worksheets("Data")
             Assert.Equal(trans.ModelName, data.Cells(2, 3))
-            Assert.Equal(trans.SerialNum, data.Cells(3, 3))
+            Assert.Equal(trans.SerialNum, CStr(data.Cells(3, 3)))
             Assert.Equal(1 / 1.02, Val(data.Cells(14, 6)), 4)
             book.Close()
         Next
@@ -345,6 +364,7 @@ Public Class MainWindowTests
         Assert.True(Pump(Function() guelph.cbBorehole.SelectedIndex = 0))
         guelph.tbSSNumIntervals.Text = "8"
         PrivateButton(guelph, "btnStart").PerformClick()
+        Assert.True(Pump(Function() guelph.dgvReadings.RowCount = 1))
         ' The sensor reading rises about 1.1 cm of water (0.016 psi) at a time: one reading each, the level falling steadily.
         For i As Integer = 1 To 8
             File.WriteAllText(pressureFile, (2.5 + i * 0.016).ToString(Globalization.CultureInfo.InvariantCulture))
