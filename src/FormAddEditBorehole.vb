@@ -130,8 +130,8 @@ Public Class FormAddEditBorehole
         End If
 
         ' Index gets the count read before AddBorehole runs, so a new borehole takes the next
-        ' position. For example, with 3 boreholes it gets 3.
-        EditBorehole.Index = ParentLocation.BoreholeCount
+        ' position. For example, with 3 boreholes it gets 3. An edited borehole keeps its own.
+        If IsAddNew Then EditBorehole.Index = ParentLocation.BoreholeCount
         EditBorehole.Location = ParentLocation
         EditBorehole.Name = tbNameText
         EditBorehole.Description = tbDescription.Text

@@ -109,7 +109,7 @@ Public Class FormAddEditLocation
             Next
         End If
 
-        EditLocation.Index = GlobalVars.Locations.LocationCount
+        If IsAddNew = True Then EditLocation.Index = GlobalVars.Locations.LocationCount
         EditLocation.Name = TempString
         EditLocation.Description = tbDescription.Text
 

@@ -117,6 +117,8 @@ Partial Public Class FormGuelphViewCampaigns
             ClearCampaign1()
             ClearCampaign2()
             ClearDoubleResults()
+            isSingle1Loaded = False
+            isSingle2Loaded = False
         End If
         SetViewOrDouble()
     End Sub

@@ -306,7 +306,7 @@ Public Class FormLocations
         LoadLocationDropdown()
 
         'SELECT SPECIFIED LOCATION
-        For i As Integer = 0 To cbLocations.Items.Count
+        For i As Integer = 0 To cbLocations.Items.Count - 1
             If cbLocations.Items(i) = SearchName Then
                 cbLocations.SelectedIndex = i
                 Exit For
@@ -323,7 +323,7 @@ Public Class FormLocations
         LoadSiteDropdown()
 
         'SELECT SPECIFIED BOREHOLE
-        For i As Integer = 0 To cbBoreholes.Items.Count
+        For i As Integer = 0 To cbBoreholes.Items.Count - 1
             If cbBoreholes.Items(i) = SearchName Then
                 cbBoreholes.SelectedIndex = i
                 Exit For

@@ -254,11 +254,11 @@ Public Class clsBorehole
                 Exit Sub
             End If
         Catch exc As Exception
-            'Set default values and exit
-            BoreholeRadius = 0
-            BoreholeSoilType = 1
-            BoreholeDescription = ""
         End Try
+        'A missing or malformed file gets default values
+        BoreholeRadius = 0
+        BoreholeSoilType = 1
+        BoreholeDescription = ""
 
     End Sub
 

@@ -149,9 +149,9 @@ Public Class clsCampaignDouble
         Omega12 = DoubleH1 * DoubleC2 / TempC
         Omega21 = (2 * DoubleH2 * DoubleH2 + DoubleRadius * DoubleRadius * DoubleC2) * DoubleC1 / (2 * TempC)
         Omega22 = (2 * DoubleH1 * DoubleH1 + DoubleRadius * DoubleRadius * DoubleC1) * DoubleC2 / (2 * TempC)
-        ' × 60 converts Kfs from per second to per minute, while PhiM stays unscaled.
+        ' × 60 converts Kfs and PhiM from per second to per minute.
         DoubleKfs = (Omega12 * DoubleQ2 - Omega11 * DoubleQ1) * 60
-        DoublePhiM = Omega21 * DoubleQ1 - Omega22 * DoubleQ2
+        DoublePhiM = (Omega21 * DoubleQ1 - Omega22 * DoubleQ2) * 60
         ' A head without a steady state contributes its -1 to both averages.
         AverageKfs = (SingleHead1.Kfs + SingleHead2.Kfs) / 2
         AveragePhiM = (SingleHead1.Phim + SingleHead2.Phim) / 2

@@ -444,9 +444,9 @@ Public Class clsCampaignSingle
             CampaignShapeFactor = ShapeFactorNow
             ' Q is per second here, so the trailing × 60 gives Kfs per minute.
             CampaignKfs = ShapeFactorNow * ROFinCmSquared / ((2 * Math.PI * C1 * C1) + (Math.PI * ShapeFactorNow * d * d) + (2 * Math.PI * C1 / SoilPhi)) * 60
-            ' This denominator is SoilPhi times the Kfs denominator, so Phim equals (Kfs / 60) /
-            ' SoilPhi.
-            CampaignPhim = ShapeFactorNow * ROFinCmSquared / ((2 * Math.PI * SoilPhi * C1 * C1) + (Math.PI * ShapeFactorNow * SoilPhi * d * d) + (2 * Math.PI * C1))
+            ' This denominator is SoilPhi times the Kfs denominator, so with the same × 60 Phim
+            ' equals Kfs / SoilPhi.
+            CampaignPhim = ShapeFactorNow * ROFinCmSquared / ((2 * Math.PI * SoilPhi * C1 * C1) + (Math.PI * ShapeFactorNow * SoilPhi * d * d) + (2 * Math.PI * C1)) * 60
         Else
             ' -1 marks "no result". clsCampaignDouble reads these values directly, so a non-steady
             ' head feeds -1 into its formulas.
@@ -480,9 +480,9 @@ Public Class clsCampaignSingle
     ''' </summary>
     ''' <returns>The contents of the Campaign file</returns>
     Public Function GetFileContents() As String
-        ' FileName(False) returns the current name without bumping the revision. The file must
-        ' already exist under that name, or ReadAllText throws.
-        Return My.Computer.FileSystem.ReadAllText(CampaignDirectory & FileName(False))
+        ' LastFileName is the file last written or loaded, revision suffix included. The file must
+        ' still exist under that name, or ReadAllText throws.
+        Return My.Computer.FileSystem.ReadAllText(CampaignDirectory & LastFileName)
     End Function
     ''' <summary>
     ''' Reads the Readings from the existing file in the Monitor directory with filename FileNameToLoad
@@ -642,6 +642,8 @@ Public Class clsCampaignSingle
         Try
             My.Computer.FileSystem.WriteAllText(CampaignDirectory & NewFileName, TextToWrite, isAppend)
         Catch ex As Exception
+            ' The previous file is kept when the new one cannot be written.
+            Exit Sub
         End Try
         ' Removing the previous file keeps one file per campaign, for example replacing
         ' "_Unfinished_Rev1" with "_Rev2" or "_UserSaved". Delete errors are ignored.

@@ -207,8 +207,9 @@ Public Class clsSettings
                 Dim SettingsString() As String = TempSettingText.Split(CType(",", Char))
                 'make sure we got 16 settings
                 If SettingsString.Count = 16 Then
-                    LastLocation = SettingsString(0)
-                    LastSite = SettingsString(1)
+                    ' Commas in the names are stored as back quotes, as in the borehole file.
+                    LastLocation = SettingsString(0).Replace("`", ",")
+                    LastSite = SettingsString(1).Replace("`", ",")
                     LastHeadHeight = CInt(SettingsString(2))
                     LastRCA = CDbl(SettingsString(3))
                     LastTimeInterval = CInt(SettingsString(4))
@@ -273,8 +274,8 @@ Public Class clsSettings
         Dim TempGuelphPath As String = GlobalVars.GuelphLocationsPath
 
         ' Field positions must match the indexes read in LoadSettings. Booleans go out as T or F,
-        ' and nothing is escaped.
-        Dim SettingsString As String = LastLocation & "," & LastSite & "," & LastHeadHeight & "," & _
+        ' and commas in the location and site names as back quotes.
+        Dim SettingsString As String = LastLocation.Replace(",", "`") & "," & LastSite.Replace(",", "`") & "," & LastHeadHeight & "," & _
                             LastRCA & "," & LastTimeInterval & "," & _
                             LastTimeUnit & "," & LastSteadyPercent & "," & LastSteadyConsecutiveReadings & "," & _
                             LastKfsUnit1 & "," & LastKfsUnit2 & "," & If(LastAlertReading, "T", "F") & "," & _

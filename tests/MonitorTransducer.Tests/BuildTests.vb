@@ -51,6 +51,19 @@ Public Class BuildTests
         Assert.Equal(4, reread(0)(0).BHRadius)
         Assert.Equal(3, reread(0)(0).SoilType)
         Assert.Equal(12, reread(0)(0).BHTemperature)
+
+        ' A site whose info file is empty reads as defaults and can be saved.
+        Directory.CreateDirectory(dir & "SOUTH FIELD\SITE 2")
+        File.WriteAllText(dir & "SOUTH FIELD\SITE 2\Borehole.txt", "")
+        reread = New clsLocations(dir)
+        Dim blank As clsBorehole = reread(0).GetBoreholeByName("SITE 2")
+        Assert.Equal(1, blank.SoilType)
+        blank.WriteBoreholeInfo()
+        ' The last location and site are kept in Settings.txt, commas and all.
+        Dim settings As New clsSettings With {.Location = "SOUTH FIELD, EAST", .Site = "SITE 1", .HeadHeight = 10}
+        settings.SaveSettings()
+        Assert.Equal("SOUTH FIELD, EAST", New clsSettings().Location)
+        Assert.Equal(10, New clsSettings().HeadHeight)
     End Sub
 
     <Fact>

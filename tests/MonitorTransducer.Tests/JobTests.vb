@@ -192,7 +192,9 @@ Public Class JobTests
         doubleHead.CalculateDoubleAndAverage()
         ' Both heads steady at 20 and 30 cm/min in a 3 cm borehole of soil category 3, as run on the sample Monitor.
         Assert.Equal(0.750243, doubleHead.Kfs, 5)
-        Assert.Equal(0.228577, doubleHead.PhiM, 5)
+        ' Phim in cm2/min, as the file and screen label it; a single head's is its Kfs over the soil's 0.12.
+        Assert.Equal(13.7146, doubleHead.PhiM, 3)
+        Assert.Equal(doubleHead.Single1.Kfs / 0.12, doubleHead.Single1.Phim, 9)
         Assert.Equal((doubleHead.Single1.Kfs + doubleHead.Single2.Kfs) / 2, doubleHead.AveKfs, 9)
         doubleHead.SaveCampaignFile()
         Dim back As New clsCampaignDouble(dir)
