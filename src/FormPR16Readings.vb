@@ -43,7 +43,7 @@ Public Class FormPR16Readings
     Dim runTimeFactor As Integer = 1
     Dim readingFrequency As Integer = 0
     Dim currentLogFile As String = ""
-    Dim CorrectionFactor As Integer = 0
+    Dim CorrectionFactor As Double = 0
     Dim EndingFHpressure As Double = 0.5
     Dim LastFHpressure As Double = 0
     Dim LastKsat As Double = 0
@@ -141,8 +141,7 @@ Public Class FormPR16Readings
             Exit Sub
         End If
 
-        ' CorrectionFactor is an Integer, so a fractional correction factor is rounded when the
-        ' test starts.
+        ' The correction factor is read when the test starts.
         If rbFallingHead.Checked Then weight += CorrectionFactor
 
         timeToGo = 0.0
@@ -335,7 +334,7 @@ Public Class FormPR16Readings
             End If
 
             ' Constant head height (H):
-            If Val(lblHeightVal.Text) <= 0 Then
+            If rbConstantHead.Checked And Val(lblHeightVal.Text) <= 0 Then
                 MessageBox.Show("Please enter the constant head height.", "Head Height Not Set", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -999,7 +998,12 @@ Public Class FormPR16Readings
                 currentLogFile = ""
             End Try
         Else
-            SaveRow(dgvReadings.RowCount - 1)
+            ' A file held open elsewhere misses this row, and the test goes on; Save Readings
+            ' writes every row again.
+            Try
+                SaveRow(dgvReadings.RowCount - 1)
+            Catch ex As Exception
+            End Try
         End If
     End Sub
 
@@ -1010,6 +1014,7 @@ Public Class FormPR16Readings
                                       "Adjusted Flow Rate: " & If(lblTempAdjFR.Text.Trim.Length > 0, lblTempAdjFR.Text & " ml/min" & vbNewLine, "") & _
                                       "Ksat: " & If(lblKsatVal.Text.Trim.Length <= 0, "Undetermined", lblKsatVal.Text & " " & cbUnitsLength.Text & "/" & cbUnitsTime.Text) & vbNewLine, True)
         Catch ex As Exception
+            MessageBox.Show("Unable to write the results to the log file " & currentLogFile & NewLine & ex.Message, "Error Writing Log File", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

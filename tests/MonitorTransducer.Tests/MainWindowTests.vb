@@ -284,7 +284,7 @@ Public Class MainWindowTests
         Dim main As Form_Main = StartMainWindow(folder)
         Dim pressureFile As String = Path.Combine(folder, GlobalVars.transdcrs(0).MfgSerialNum, "pressure.txt")
         File.WriteAllText(pressureFile, "0.1")
-        Assert.True(Pump(Function() Math.Abs(GlobalVars.transdcrs(0).CalibratedPressure() - 0.1) < 0.001))
+        Assert.True(Pump(Function() GlobalVars.transdcrs(0).StabilizedPressure(5, 10) = "7.0"))
         main.PanelButtonClicked(0, 2)
         Dim pr16 As FormPR16Readings = Application.OpenForms.OfType(Of FormPR16Readings).Single()
         Assert.True(Pump(Function() Not pr16.tmrStartup.Enabled))
@@ -296,14 +296,21 @@ Public Class MainWindowTests
                               message.Close()
                           End Sub, "MessageBoxForm")
         PrivateButton(pr16, "btnStart").PerformClick()
+        Assert.True(Pump(Function() pr16.dgvReadings.RowCount = 1))
+        ' The 4.5 cm correction factor is added whole.
+        Assert.Equal("11.5", pr16.dgvReadings(4, 0).Value)
+        Dim csvFile As String = Directory.GetFiles("C:/SEC/Monitor/PR16_Log_Files", pr16.tbLogFileName.Text & "_*.CSV").Single()
         ' The head falls from about 7 cm to below the 0.5 cm end height (4.5 cm correction factor included).
         For Each psi As String In {"0.08", "0.06", "0.04", "0.02", "0", "-0.02", "-0.04", "-0.06", "-0.08"}
             File.WriteAllText(pressureFile, psi)
+            ' Held open elsewhere for one reading, the file misses that row and the run goes on.
+            Dim held As FileStream = If(psi = "0.02", New FileStream(csvFile, FileMode.Open, FileAccess.Read, FileShare.Read), Nothing)
             Pump(Function() ended, 2)
+            If held IsNot Nothing Then held.Close()
         Next
         Assert.True(Pump(Function() ended))
         Assert.True(Val(pr16.lblKsatVal.Text) > 0)
-        Dim csv As String = File.ReadAllText(Directory.GetFiles("C:/SEC/Monitor/PR16_Log_Files", pr16.tbLogFileName.Text & "_*.CSV").Single())
+        Dim csv As String = File.ReadAllText(csvFile)
         Assert.Contains("Falling Head Measurement", csv)
         Assert.Contains(Environment.NewLine & "2, ", csv)
         Assert.Contains("Ksat: " & pr16.lblKsatVal.Text, csv)
