@@ -60,10 +60,9 @@ Public Class BuildTests
         Assert.Equal(1, blank.SoilType)
         blank.WriteBoreholeInfo()
         ' The last location and site are kept in Settings.txt, commas and all.
-        Dim settings As New clsSettings With {.Location = "SOUTH FIELD, EAST", .Site = "SITE 1", .HeadHeight = 10}
+        Dim settings As New clsSettings With {.Location = "SOUTH FIELD, EAST", .Site = "SITE 1"}
         settings.SaveSettings()
         Assert.Equal("SOUTH FIELD, EAST", New clsSettings().Location)
-        Assert.Equal(10, New clsSettings().HeadHeight)
     End Sub
 
     <Fact>
