@@ -21,8 +21,7 @@ Public Class FormCalibration
     Const DGVColAMax = 10
     Const DGVColAHlf = 11
     ''' <summary>
-    ''' The numbering jumps from 11 to 13 because 12 is the hidden Actual 0 column. btnPrint_Click
-    ''' also uses 13 to 17 as sheet row numbers, so changing these moves cells on the spec sheet.
+    ''' The numbering jumps from 11 to 13 because 12 is the hidden Actual 0 column.
     ''' </summary>
     Const DGVColANHf = 13
     Const DGVColANMx = 14
@@ -262,7 +261,7 @@ Public Class FormCalibration
                 dgvMonitors.Item(DGVColModl, i).Value = model
                 ' SelectedIndex is -1 when the name is typed rather than picked, which gives model
                 ' number 0, and btnPrint_Click skips that number.
-                dgvMonitors.Item(DGVColMdlN, i).Value = CInt(cboModel.SelectedIndex + 1)
+                dgvMonitors.Item(DGVColMdlN, i).Value = cboModel.SelectedIndex + 1
             Next
 
             Try     ' Set max PSI
@@ -316,7 +315,6 @@ Public Class FormCalibration
             xlApp = New Excel.Application
 
             Dim model As Integer = 0
-            Dim span As Integer = GlobalVars.transdcrs(dev).Gain
             Try
                 model = CType(dgvMonitors.Item(DGVColMdlN, dev).Value, Integer)
             Catch ex As Exception
@@ -339,18 +337,18 @@ Public Class FormCalibration
                 ' Column C rows 13 to 17 get readings from max to negative max. Column D gets the
                 ' reference pressures, with row 15 (zero) left as it is. Column F rows 13 to 15
                 ' get a, b and c.
-                xlWorkSheet.Cells(DGVColANHf, 3) = dgvMonitors.Item(DGVColCMax, dev).Value
-                xlWorkSheet.Cells(DGVColANMx, 3) = dgvMonitors.Item(DGVColCHlf, dev).Value
-                xlWorkSheet.Cells(DGVColCalA, 3) = dgvMonitors.Item(DGVColCZro, dev).Value
-                xlWorkSheet.Cells(DGVColCalB, 3) = dgvMonitors.Item(DGVColCNHf, dev).Value
-                xlWorkSheet.Cells(DGVColCalC, 3) = dgvMonitors.Item(DGVColCNMx, dev).Value
-                xlWorkSheet.Cells(DGVColANHf, 4) = tbMax.Text
-                xlWorkSheet.Cells(DGVColANMx, 4) = tbHalfMax.Text
-                xlWorkSheet.Cells(DGVColCalB, 4) = tbNegHalfMax.Text
-                xlWorkSheet.Cells(DGVColCalC, 4) = tbNegMax.Text
-                xlWorkSheet.Cells(DGVColANHf, 6) = dgvMonitors.Item(DGVColCalA, dev).Value
-                xlWorkSheet.Cells(DGVColANMx, 6) = dgvMonitors.Item(DGVColCalB, dev).Value
-                xlWorkSheet.Cells(DGVColCalA, 6) = dgvMonitors.Item(DGVColCalC, dev).Value
+                xlWorkSheet.Cells(13, 3) = dgvMonitors.Item(DGVColCMax, dev).Value
+                xlWorkSheet.Cells(14, 3) = dgvMonitors.Item(DGVColCHlf, dev).Value
+                xlWorkSheet.Cells(15, 3) = dgvMonitors.Item(DGVColCZro, dev).Value
+                xlWorkSheet.Cells(16, 3) = dgvMonitors.Item(DGVColCNHf, dev).Value
+                xlWorkSheet.Cells(17, 3) = dgvMonitors.Item(DGVColCNMx, dev).Value
+                xlWorkSheet.Cells(13, 4) = tbMax.Text
+                xlWorkSheet.Cells(14, 4) = tbHalfMax.Text
+                xlWorkSheet.Cells(16, 4) = tbNegHalfMax.Text
+                xlWorkSheet.Cells(17, 4) = tbNegMax.Text
+                xlWorkSheet.Cells(13, 6) = dgvMonitors.Item(DGVColCalA, dev).Value
+                xlWorkSheet.Cells(14, 6) = dgvMonitors.Item(DGVColCalB, dev).Value
+                xlWorkSheet.Cells(15, 6) = dgvMonitors.Item(DGVColCalC, dev).Value
 
                 ' A failed save or preview is swallowed; the workbook is still closed and Excel
                 ' quit.
@@ -539,7 +537,7 @@ Public Class FormCalibration
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer
-        Dim temp As Double
+        Dim calibratedPressure As Double
         Dim pressure As Double
         Dim transducer As Transducer
 
@@ -548,9 +546,9 @@ Public Class FormCalibration
             pressure = transducer.Pressure
             ' Same form as the fit, a + b·r + c·r^3, with no square term. For example, a=0.1,
             ' b=0.98, c=0.0001 and r=10 give 0.1 + 9.8 + 0.1 = 10.0.
-            temp = transducer.NewAdjA + transducer.NewAdjB * pressure + transducer.NewAdjC * pressure * pressure * pressure
+            calibratedPressure = transducer.NewAdjA + transducer.NewAdjB * pressure + transducer.NewAdjC * pressure * pressure * pressure
             dgvMonitors.Item(DGVColRawP, i).Value = pressure
-            dgvMonitors.Item(DGVColCalP, i).Value = temp
+            dgvMonitors.Item(DGVColCalP, i).Value = calibratedPressure
         Next
     End Sub
 
@@ -561,41 +559,37 @@ Public Class FormCalibration
     Public Sub ComputeCalibrationCoeffs()
         ' n is the last index, so the loop covers five points and n + 1 is 5 in the matrix.
         Dim n = 4
-        Dim sumR, sumR2, sumR3, sumR4, sumRP, sumRRP, sumRRRP, sumRRRRP As Double
+        Dim sumR, sumR2, sumR3, sumR4, sumR6, sumP, sumRP, sumR3P As Double
 
-        sumR = 0.0 : sumR2 = 0.0 : sumR3 = 0.0 : sumR4 = 0.0 : sumRP = 0.0 : sumRRP = 0.0 : sumRRRP = 0.0 : sumRRRRP = 0.0
+        sumR = 0.0 : sumR2 = 0.0 : sumR3 = 0.0 : sumR4 = 0.0 : sumR6 = 0.0 : sumP = 0.0 : sumRP = 0.0 : sumR3P = 0.0
         For j = 0 To n
             'NB: p=calibrated pressures, r= digital readings
-            Dim rr = r(j)       'digital
-            ' These names count letters, not powers: rrr is r^2, rrrr r^3, rrrrr r^4 and rrrrrr
-            ' r^6.
-            Dim rrr = rr * rr       'squared
-            Dim rrrr = rrr * rr     'cubed
-            Dim rrrrr = rrr * rrr   'to the fourth power
-            Dim rrrrrr = rrrr * rrrr    'to the sixth power
+            Dim r1 = r(j)       'digital
+            Dim r2 = r1 * r1       'squared
+            Dim r3 = r2 * r1     'cubed
+            Dim r4 = r2 * r2   'to the fourth power
+            Dim r6 = r3 * r3    'to the sixth power
             Dim pp = p(j)       ' calibrated
 
             ' Sum r to the 1st, 2nd, 3rd, 4th, and 6th power
-            sumR += rr
-            sumR2 += rrr
-            sumR3 += rrrr
-            sumR4 += rrrrr
-            ' Despite its name sumRP is the sum of r^6; sumRRP is the sum of p, sumRRRP of r·p and
-            ' sumRRRRP of r^3·p.
-            sumRP += rrrrrr
+            sumR += r1
+            sumR2 += r2
+            sumR3 += r3
+            sumR4 += r4
+            sumR6 += r6
 
             'Sum Pressure times r to the 0th, 1st, and 3rd power
-            sumRRP += pp
-            sumRRRP += rr * pp      '1st
-            sumRRRRP += rrrr * pp   '3rd
+            sumP += pp
+            sumRP += r1 * pp      '1st
+            sumR3P += r3 * pp   '3rd
         Next
 
         ' Each entry sums products of the basis 1, r and r^3. If all five readings are equal the
         ' matrix is singular.
         Dim ar(,) = {{n + 1, sumR, sumR3},
                      {sumR, sumR2, sumR4},
-                     {sumR3, sumR4, sumRP}}
-        Dim b() = {sumRRP, sumRRRP, sumRRRRP}
+                     {sumR3, sumR4, sumR6}}
+        Dim b() = {sumP, sumRP, sumR3P}
         Dim res() = Solve3x3(ar, b)
 
         polyA = res(0)
