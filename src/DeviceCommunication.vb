@@ -25,7 +25,7 @@ Public Class DeviceCommunication
     Private EpromBuffer(255) As Integer
     Private isReset As Boolean = False
 
-    Private mcpHandle(19) As IntPtr
+    Private mcpHandle(MaxPanels - 1) As IntPtr
 
     Private sysPath As Text.StringBuilder
 
@@ -55,8 +55,8 @@ Public Class DeviceCommunication
         Next
         While (True)
             deviceCount = MCP2210.M_Mcp2210_GetConnectedDevCount(VID, PID)
-            If (deviceCount > 20) Then
-                deviceCount = 20
+            If (deviceCount > MaxPanels) Then
+                deviceCount = MaxPanels
             End If
             ' Any change in count, or a transfer that lost its device, closes every handle and
             ' reopens all devices by index, so transdcrs(i) and mcpHandle(i) describe the same
@@ -64,10 +64,10 @@ Public Class DeviceCommunication
             If deviceCount <> prevDevCount Or needInitialization Then 'if devices were added or subtracted
                 needInitialization = False
                 CloseAll()
-                For i = 0 To 19
+                For i = 0 To MaxPanels - 1
                     ' The previous list is parked in slots 21 to 40 so reconnected devices can be
                     ' matched by serial number. This is why deviceCount is capped at 20 above.
-                    transdcrs(i + 21) = transdcrs(i)
+                    transdcrs(i + MaxPanels + 1) = transdcrs(i)
                 Next
                 ' collect current transducers to use & identify new ones
                 For i = 0 To deviceCount - 1
@@ -82,7 +82,7 @@ Public Class DeviceCommunication
                     ' Integer.
                     If ret <> -30 Then
                         strSerialNumber = sb.ToString().Trim
-                        For j = 21 To 40
+                        For j = MaxPanels + 1 To MaxPanels * 2
                             If transdcrs(j).MfgSerialNum = strSerialNumber Then
                                 transdcrs(i) = transdcrs(j)
                                 transdcrs(i).status = 1
@@ -155,7 +155,7 @@ Public Class DeviceCommunication
 
         ' Handles are reset to Nothing so a value from an earlier enumeration cannot match a
         ' transducer's FileHandle.
-        For i = 0 To 19
+        For i = 0 To MaxPanels - 1
             MCP2210.M_Mcp2210_Close(mcpHandle(i))
             mcpHandle(i) = Nothing
         Next
@@ -227,8 +227,8 @@ Public Class DeviceCommunication
         If indx = 0 And byte0Filter = &H1F Then
             ' The raw bytes of the first device are captured here, before the masking and division
             ' below change ucToReceive in place.
-            currentTransducer.TransPressureBytes = String.Join(" ", Array.ConvertAll(ucToReceive, New Converter(Of Byte, String)(Function(b) b.ToString())))
-            currentTransducer.TransPressureBits = String.Join(" ", Array.ConvertAll(ucToReceive, New Converter(Of Byte, String)(Function(b As Byte) Convert.ToString(b, 2).PadLeft(8, "0"c))))
+            currentTransducer.TransPressureBytes = String.Join(" ", Array.ConvertAll(ucToReceive, Function(b) b.ToString()))
+            currentTransducer.TransPressureBits = String.Join(" ", Array.ConvertAll(ucToReceive, Function(b) Convert.ToString(b, 2).PadLeft(8, "0"c)))
         End If
 
         ucToReceive(2) = ucToReceive(2) \ 16
@@ -567,15 +567,15 @@ Public Class DeviceCommunication
     ''' stores them. If parsing fails, the result is Nothing (Date.MinValue).
     ''' </summary>
     Private Function ReadEEDateTime(ByVal indx As Integer) As Date       '6 bytes
-        Dim valString As String = EpromBuffer(indx).ToString("D2")
-        Dim valDay As String = EpromBuffer(indx + 1).ToString("D2")
-        Dim valMonth As String = EpromBuffer(indx + 2).ToString("D2")
+        Dim valYear As String = EpromBuffer(indx).ToString("D2")
+        Dim valMonth As String = EpromBuffer(indx + 1).ToString("D2")
+        Dim valDay As String = EpromBuffer(indx + 2).ToString("D2")
         Dim valHour As String = EpromBuffer(indx + 3).ToString("D2")
         Dim valMinute As String = EpromBuffer(indx + 4).ToString("D2")
         Dim valSecond As String = EpromBuffer(indx + 5).ToString("D2")
         Dim retDateTime As Date
         Try
-            retDateTime = Date.ParseExact(valDay + "/" + valMonth + "/20" + valString + " " + valHour + ":" + valMinute + ":" + valSecond, "MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            retDateTime = Date.ParseExact(valMonth + "/" + valDay + "/20" + valYear + " " + valHour + ":" + valMinute + ":" + valSecond, "MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             retDateTime = Nothing
         End Try
