@@ -107,16 +107,16 @@ Public Class FormGraph
     End Sub
     Private Sub FormGraph_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim PressureT As Double = 1.0
-        Dim numYticks = 6
-        Dim numXticks = 10
-        Dim nY As Integer = Me.Width
-        Dim nX As Integer = PnlXlabels.Top
-        Dim xScale As Double = nY / xRangeSeconds
-        Dim yPixelsPerTick As Integer = CInt(nY / numYticks)
-        Dim xPixelsPerTick As Integer = CInt(nX / numXticks)
+        Dim numXticks = 6
+        Dim numYticks = 10
+        Dim graphWidth As Integer = Me.Width
+        Dim graphHeight As Integer = PnlXlabels.Top
+        Dim xScale As Double = graphWidth / xRangeSeconds
+        Dim xPixelsPerTick As Integer = CInt(graphWidth / numXticks)
+        Dim yPixelsPerTick As Integer = CInt(graphHeight / numYticks)
 
         ' via this graph total time on screen is 2 times xAxisRange (time axis), 
-        Dim xPixelsPerSecond As Double = nY / (xRangeSeconds * 2)
+        Dim xPixelsPerSecond As Double = graphWidth / (xRangeSeconds * 2)
 
         If isGraphRunning Then
             ' How many xUnits has the graph shifted from the last graph point
@@ -131,12 +131,12 @@ Public Class FormGraph
         End If
         Dim xStartPoint As Integer = CInt(xPixelsPerSecond - xOffset) ' ReSet starting point of graph, shift Left
         ' DRAW VERTICAL GRID LINES
-        For X As Integer = xStartPoint To (nY + yPixelsPerTick + xStartPoint) Step yPixelsPerTick
-            e.Graphics.DrawLine(Pens.Black, X, 0, X, nX)
+        For X As Integer = xStartPoint To (graphWidth + xPixelsPerTick + xStartPoint) Step xPixelsPerTick
+            e.Graphics.DrawLine(Pens.Black, X, 0, X, graphHeight)
         Next X
         ' DRAW HORZ GRID LINES
-        For Y As Integer = 0 To nX Step xPixelsPerTick
-            e.Graphics.DrawLine(Pens.Black, 0, Y, nY, Y)
+        For Y As Integer = 0 To graphHeight Step yPixelsPerTick
+            e.Graphics.DrawLine(Pens.Black, 0, Y, graphWidth, Y)
         Next Y
         'GRAPH PPTS finally here we graph the points, connecting them with lines
         Dim yScale As Double = (yScaleMax - yScaleMin) / PnlXlabels.Top
@@ -177,7 +177,7 @@ Public Class FormGraph
             iSrc = graphSeries(iColorIdx)
             If iSrc > -1 Then
                 Dim iPrevSrc As Integer
-                Dim X As Double = nY + xPixelsPerSecond - xOffsetPts
+                Dim X As Double = graphWidth + xPixelsPerSecond - xOffsetPts
                 Dim myPen As New Pen(colorKey(iColorIdx), 2.0F)
                 iPrevSrc = graphPtsIndex
                 Dim Y As Integer = CInt((yScaleMax - (graphPpts(iSrc, iPrevSrc) * PressureT)) / yScale)      'PRESSURE
