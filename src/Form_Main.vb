@@ -416,24 +416,24 @@ Public Class Form_Main
         If buttonClicked < 1 Or buttonClicked > 4 Then TimerMainDisplay.Enabled = True : Exit Sub
         Dim formFound As Form = Nothing
         Dim globalForm As Form
-        Dim formSerial As Integer = 0
+        Dim openFormButton As Integer = 0
         For Each globalForm In My.Application.OpenForms        'Search for any other windows
             formFound = globalForm
             For i As Integer = 1 To 4                          'open for this monitor
                 ' Per-monitor windows are tagged "<button>-<serial>", with button 1 to 4.
-                ' formSerial keeps the button number of the first window found for this monitor.
+                ' openFormButton keeps the button number of the first window found for this monitor.
                 If formFound.Tag = Trim(i.ToString) & "-" & CurrentTransducer.SerialNum Then
-                    formSerial = i
+                    openFormButton = i
                     Exit For
                 End If
             Next i
-            If formSerial > 0 Then Exit For
+            If openFormButton > 0 Then Exit For
         Next
         ' The same kind of window is already open, so it is brought forward instead of opening a
         ' second one.
-        If formSerial = buttonClicked Then
+        If openFormButton = buttonClicked Then
             formFound.Focus()
-        ElseIf formSerial > 0 Then                  'Found a window open for this monitor
+        ElseIf openFormButton > 0 Then                  'Found a window open for this monitor
             MessageBox.Show("There is already a form open for this Monitor. You must close that window before you can open another")
             ' A different window is open for this monitor. The button just pressed is greyed, and
             ' no new window opens.
@@ -648,7 +648,6 @@ Public Class Form_Main
     'Assumes that DeviceCount is correct
     Private Sub AddPanels()
 
-        Dim T As Date = Now
         ' Every panel is detached and hidden first, so panels beyond DeviceCount do not stay on
         ' screen. Only the first DeviceCount are shown again at the end.
         For i As Integer = 0 To MaxPanels - 1
@@ -670,7 +669,6 @@ Public Class Form_Main
                 transdcrs(i).IsChanged = False
                 transdcrs(i).isLoaded = False
             Next
-            Dim T2 As Date = Now
             Dim prty, lastPrty As Integer
             lastPrty = 0
             ' Priorities are made strictly increasing in display order: [3,3,5] becomes [3,4,5],
@@ -752,7 +750,6 @@ Public Class Form_Main
         panelLeft = (pnlScroll.Width - tPanels(0).Width) / 2
         Dim totalPanelsHeight As Integer = lblStatus.Top - 50
         topMargin = 0
-        panelHeight = 90
         panelHeight = tPanels(0).Height
         ' When all panels fit above the status line, the spare height is shared out, with half a
         ' gap above the first panel. Otherwise they stack at panel height and pnlScroll scrolls.
@@ -912,13 +909,13 @@ Public Class Form_Main
         Dim idx As Integer = cboGraphTimeRange.SelectedIndex
         ' Index times 60 seconds, except index 0 is 30 s and indexes above 5 are 600 s. Index 3
         ' gives 180 s.
-        Dim yr As Integer = idx * 60
-        If idx = 0 Then yr = 30
-        If idx > 5 Then yr = 600
-        frmLiveGraph.xAxisRangeInSeconds = yr
+        Dim xRange As Integer = idx * 60
+        If idx = 0 Then xRange = 30
+        If idx > 5 Then xRange = 600
+        frmLiveGraph.xAxisRangeInSeconds = xRange
     End Sub
 
-    Private Sub PnlLiveParent_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PnlLiveGraph.Resize
+    Private Sub PnlLiveGraph_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PnlLiveGraph.Resize
         AdjustYLabels()
     End Sub
 
