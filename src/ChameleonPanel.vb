@@ -27,7 +27,7 @@ Public Class ChameleonPanel
         End Set
     End Property
 
-    Private Sub TransducerPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ChameleonPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

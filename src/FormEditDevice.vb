@@ -56,7 +56,7 @@ Public Class FormEditDevice
 
         ' Load reads trans, so TransIndex must be set before the form is shown.
         If trans.LoggingManual Then
-            pnlLogFile.BackColor = Color.FromArgb(CInt(255), CInt(240), CInt(242))
+            pnlLogFile.BackColor = Color.FromArgb(255, 240, 242)
         Else
             pnlLogFile.BackColor = Color.Honeydew
         End If
@@ -81,8 +81,6 @@ Public Class FormEditDevice
                     Environment.NewLine & _
                     "have an extension of .TXT, so do not enter an extension.")
 
-        Dim units() As String = {"psi", "kPa", "bar", "centibar", "millibar", "kgf/cm²", _
-                                 "mmHg (torr)", "inHg", "mH2O"}
         For i As Integer = 1 To NumPrsrUnits()
             cboPunit.Items.Add(PressureUnits(i))
         Next

@@ -473,7 +473,7 @@ Public Class FormPR16Readings
         RunTimeChanged()
     End Sub
 
-    Private Sub SplitContainer1_Panel1_Paint(sender As Object, e As PaintEventArgs) Handles SplitHorizontal.Panel1.Paint
+    Private Sub SplitHorizontal_Panel1_Paint(sender As Object, e As PaintEventArgs) Handles SplitHorizontal.Panel1.Paint
 
     End Sub
 

@@ -37,7 +37,7 @@ Public Class FormPressureLogger
 
 
     
-    Private Sub FormReadings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormPressureLogger_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Load initial data into tables, text files, etc. when the form loads
         PressureUnit = trans.LogPUnit ' Get logging pressure unit
@@ -54,7 +54,7 @@ Public Class FormPressureLogger
 
     End Sub
 
-    Private Sub FormReadings_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub FormPressureLogger_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         'If form is resized, make sure Chart fits onto the form
         'Also, make sure that the logo/header in the upper left corner re-sizes
         'accordingly.
@@ -72,7 +72,7 @@ Public Class FormPressureLogger
 
     End Sub
 
-    Private Sub FormReadings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormPressureLogger_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         tmrMonitor.Enabled = False
         TimerLog.Enabled = False
         trans.Mode = 0 ' Set Monitor back to manual mode.
@@ -321,7 +321,7 @@ Public Class FormPressureLogger
         Dim ex As Exception
 
         ' Serial number of this Monitor; only lines with this serial number are loaded
-        Dim sPSIHeader As String = Trim(trans.SerialNum)
+        Dim sSerialNumber As String = Trim(trans.SerialNum)
 
         Try
             pptAdded = False
@@ -362,7 +362,7 @@ Public Class FormPressureLogger
                         ParseFields()
 
                         ' Only include lines for this Monitor
-                        If Trim(fields(FLD_SERNUMBR)) <> sPSIHeader Then
+                        If Trim(fields(FLD_SERNUMBR)) <> sSerialNumber Then
                             Continue While
                         End If
 
