@@ -117,8 +117,8 @@ Public Class FormAddEditBorehole
         'Check to see if this borehole already exists.
         If IsAddNew Then
             ' The duplicate check ignores case and surrounding spaces, and runs only when adding.
-            For LocationCounter As Integer = 0 To ParentLocation.BoreholeCount - 1
-                If ParentLocation.Borehole(LocationCounter).Name.Trim.ToUpper = tbNameText.ToUpper Then
+            For BoreholeCounter As Integer = 0 To ParentLocation.BoreholeCount - 1
+                If ParentLocation.Borehole(BoreholeCounter).Name.Trim.ToUpper = tbNameText.ToUpper Then
                     MsgBox("Location " & ParentLocation.Name & " already has a borehole named " & tbNameText & "." & vbCrLf & _
                            "Please select a borehole name that is not already used.", MsgBoxStyle.OkOnly, _
                            "Duplicate Borehole Name")

@@ -309,10 +309,10 @@ Public Class FormGuelphCampaign
             LblRight.Left = currentRight
             LblBottom.Top = currentBottom
 
-            LblLeft.Height = CInt(currentBottom - currentY)
-            LblRight.Height = CInt(currentBottom - currentY)
-            LblTop.Width = CInt(currentRight - currentX)
-            LblBottom.Width = CInt(currentRight - currentX)
+            LblLeft.Height = currentBottom - currentY
+            LblRight.Height = currentBottom - currentY
+            LblTop.Width = currentRight - currentX
+            LblBottom.Width = currentRight - currentX
         End If
     End Sub
 
@@ -483,7 +483,6 @@ Public Class FormGuelphCampaign
         AddReadingToDGV(NewRead)
 
 
-        Dim t As DateTime = Now
         CalculateR2()
 
         CurrentCampaign.CalculateResults(IsSteadyState)
@@ -523,8 +522,8 @@ Public Class FormGuelphCampaign
         Dim row As Integer = dgvReadings.Rows.Count
         ' PadRight pads to a total length, and "#,##0." is 6 characters, so a setting of 2 gives
         ' "#,##0.00" (two decimals), and 0 gives no decimals.
-        Dim Measurement1 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsLevel + 6, "0"c)
-        Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
+        Dim LevelFormat As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsLevel + 6, "0"c)
+        Dim RateFormat As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
 
         dgvReadings.Rows.Add()
 
@@ -535,13 +534,13 @@ Public Class FormGuelphCampaign
         End If
         dgvReadings.Item(0, row).Value = NewRead.ReadTime.ToLongTimeString
 
-        dgvReadings.Item(2, row).Value = NewRead.ReadLevel.ToString(Measurement1)
+        dgvReadings.Item(2, row).Value = NewRead.ReadLevel.ToString(LevelFormat)
 
         ' The first row has no previous reading, so its interval columns stay blank.
         If row > 0 Then
             dgvReadings.Item(1, row).Value = NewRead.ReadIntervalTime.ToString("#,##0")
-            dgvReadings.Item(3, row).Value = NewRead.ReadIntervalLevelOfFall.ToString(Measurement1)
-            dgvReadings.Item(4, row).Value = NewRead.RateOfFall.ToString(Measurement2)
+            dgvReadings.Item(3, row).Value = NewRead.ReadIntervalLevelOfFall.ToString(LevelFormat)
+            dgvReadings.Item(4, row).Value = NewRead.RateOfFall.ToString(RateFormat)
             ' Rate of fall in cm/min times area in cm² gives cm³/min, which is ml/min. Example:
             ' 0.5 x 35.22 = 17.61, shown as "18".
             dgvReadings.Item(5, row).Value = (NewRead.RateOfFall * CurrentCampaign.ReservoirArea).ToString("#,##0")
@@ -752,13 +751,13 @@ Public Class FormGuelphCampaign
         ' Write results to display if needed
         If IsSteadyState Then
 
-            Dim Measurement2 As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
+            Dim RateFormat As String = "#,##0.".PadRight(GlobalVars.Settings.DecimalsRate + 6, "0"c)
             ' The displayed flow rate is read back from trans after temperature and flow rate are
             ' set on it, so these two assignments must come first.
             trans.PR16Temperature = CurrentSite.BHTemperature
             trans.PR16FlowRate = CurrentCampaign.SteadyFlowRate
-            lblFlowRate.Text = trans.PR16AdjFlowRate.ToString(Measurement2) & " ml/min"
-            LblRateOfFall.Text = CurrentCampaign.SteadyRateOfFall.ToString(Measurement2) & " cm/min"
+            lblFlowRate.Text = trans.PR16AdjFlowRate.ToString(RateFormat) & " ml/min"
+            LblRateOfFall.Text = CurrentCampaign.SteadyRateOfFall.ToString(RateFormat) & " cm/min"
 
             ' Calculate Kfs As Well
             pnlFlowRate.BackColor = ColorSteadyYes
@@ -819,7 +818,7 @@ Public Class FormGuelphCampaign
             ' The file name is relative, so it is looked up in the current working directory. Any
             ' failure falls back to the Hand system sound.
             player.Play()
-        Catch TestException As Exception
+        Catch ex As Exception
             System.Media.SystemSounds.Hand.Play()
         End Try
     End Sub

@@ -37,9 +37,9 @@ Partial Public Class FormGuelphViewCampaigns
             LblPhimAverage.Text = CampaignDouble.AvePhiM.ToString("0.000")
             ' The result labels follow the current unit dropdowns, so changing a unit alters only
             ' the display, not the stored Kfs.
-            Dim kfsUnit As Integer = cbKfsUnit1.SelectedIndex, kfBUnit As Integer = cbKfsUnit2.SelectedIndex
-            LblKfsDouble.Text = FormatKsat(ConvertKsat(CampaignDouble.Kfs, kfsUnit, kfBUnit))
-            LblKfsAverage.Text = FormatKsat(ConvertKsat(CampaignDouble.AveKfs, kfsUnit, kfBUnit))
+            Dim lengthUnit As Integer = cbKfsUnit1.SelectedIndex, timeUnit As Integer = cbKfsUnit2.SelectedIndex
+            LblKfsDouble.Text = FormatKsat(ConvertKsat(CampaignDouble.Kfs, lengthUnit, timeUnit))
+            LblKfsAverage.Text = FormatKsat(ConvertKsat(CampaignDouble.AveKfs, lengthUnit, timeUnit))
             PnlResultsDouble.Visible = True
             PnlResultsAverage.Visible = True
             BtnSaveDouble.Enabled = True
@@ -237,36 +237,32 @@ Partial Public Class FormGuelphViewCampaigns
         ' clear.
         ToGrid.Rows.Clear()
         If FromCampaign.ReadingCount() > 0 Then
-            Dim TimeStr As String, LevelStr As String, startTime As DateTime, startLevel As Double
+            Dim LevelFormat As String, RateFormat As String, startTime As DateTime, startLevel As Double
             startTime = FromCampaign.Reading(0).ReadTime
             startLevel = FromCampaign.Reading(0).ReadLevel
-            Dim endTime As DateTime = startTime, endLevel As Double = startLevel
             ' The first reading has no interval, so its row carries only time and level.
             ToGrid.Rows.Add()
             ToGrid.Item(0, 0).Value = startTime.TimeOfDay
             ToGrid.Item(2, 0).Value = startLevel
 
-            TimeStr = "#,##0"
-            LevelStr = "#,##0"
+            LevelFormat = "#,##0"
+            RateFormat = "#,##0"
             For i As Integer = 1 To FromCampaign.ReadingCount - 1
-                Dim r As clsReading, t As DateTime = FromCampaign.Reading(i).ReadTime, _
-                    lv As Double = FromCampaign.Reading(i).ReadLevel
+                Dim r As clsReading
                 r = FromCampaign.Reading(i)
                 'intervals
                 ToGrid.Rows.Add()
                 ToGrid.Item(0, i).Value = r.ReadTime.TimeOfDay
                 ToGrid.Item(1, i).Value = r.ReadIntervalTime
-                ToGrid.Item(2, i).Value = r.ReadLevel.ToString(TimeStr)
-                ToGrid.Item(3, i).Value = r.ReadIntervalLevelOfFall.ToString(TimeStr)
-                ToGrid.Item(4, i).Value = r.RateOfFall.ToString(LevelStr)
+                ToGrid.Item(2, i).Value = r.ReadLevel.ToString(LevelFormat)
+                ToGrid.Item(3, i).Value = r.ReadIntervalLevelOfFall.ToString(LevelFormat)
+                ToGrid.Item(4, i).Value = r.RateOfFall.ToString(RateFormat)
                 ' Rate of fall times reservoir area, e.g. 2 × 35 = 70. The "#,##0" format rounds
                 ' to whole numbers, so 0.4 shows as 0.
-                ToGrid.Item(5, i).Value = (r.RateOfFall * FromCampaign.ReservoirArea).ToString(LevelStr)
+                ToGrid.Item(5, i).Value = (r.RateOfFall * FromCampaign.ReservoirArea).ToString(RateFormat)
                 ' The value is printed as stored with a % sign, not scaled, e.g. 98.25 gives
                 ' "98.3%".
                 ToGrid.Item(6, i).Value = r.Rsquared.ToString("#0.0") & "%"
-                endTime = t
-                endLevel = lv
             Next
         End If
     End Sub

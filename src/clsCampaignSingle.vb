@@ -434,19 +434,19 @@ Public Class clsCampaignSingle
             End If
             ' Rate of fall in cm/min times area in cm2 gives cm3/min, and dividing by 60 gives
             ' cm3/s. For example, 1.2 × 50 / 60 = 1 cm3/s.
-            Dim ROFinCmSquared As Double = CampaignSteadyRateOfFall * CampaignReservoirArea / 60
+            Dim FlowRateCm3PerSec As Double = CampaignSteadyRateOfFall * CampaignReservoirArea / 60
             ' The viscosity polynomial is skipped at 20 °C. At 20 it would give 0.0016 + 0.001 +
             ' 0.9979 = 1.0005, so the skip changes results by about 0.05%.
             If CampaignWaterTemperature <> 20 Then
-                ROFinCmSquared = ROFinCmSquared * (4 * 10 ^ -6 * CampaignWaterTemperature * CampaignWaterTemperature + 5 * 10 ^ -5 * CampaignWaterTemperature + 0.9979)
+                FlowRateCm3PerSec = FlowRateCm3PerSec * (4 * 10 ^ -6 * CampaignWaterTemperature * CampaignWaterTemperature + 5 * 10 ^ -5 * CampaignWaterTemperature + 0.9979)
             End If
 
             CampaignShapeFactor = ShapeFactorNow
             ' Q is per second here, so the trailing × 60 gives Kfs per minute.
-            CampaignKfs = ShapeFactorNow * ROFinCmSquared / ((2 * Math.PI * C1 * C1) + (Math.PI * ShapeFactorNow * d * d) + (2 * Math.PI * C1 / SoilPhi)) * 60
+            CampaignKfs = ShapeFactorNow * FlowRateCm3PerSec / ((2 * Math.PI * C1 * C1) + (Math.PI * ShapeFactorNow * d * d) + (2 * Math.PI * C1 / SoilPhi)) * 60
             ' This denominator is SoilPhi times the Kfs denominator, so with the same × 60 Phim
             ' equals Kfs / SoilPhi.
-            CampaignPhim = ShapeFactorNow * ROFinCmSquared / ((2 * Math.PI * SoilPhi * C1 * C1) + (Math.PI * ShapeFactorNow * SoilPhi * d * d) + (2 * Math.PI * C1)) * 60
+            CampaignPhim = ShapeFactorNow * FlowRateCm3PerSec / ((2 * Math.PI * SoilPhi * C1 * C1) + (Math.PI * ShapeFactorNow * SoilPhi * d * d) + (2 * Math.PI * C1)) * 60
         Else
             ' -1 marks "no result". clsCampaignDouble reads these values directly, so a non-steady
             ' head feeds -1 into its formulas.
@@ -541,13 +541,13 @@ Public Class clsCampaignSingle
                     End If
                     Dim ReadingStrings() As String = S(i).Split(",")
                     Dim ThisRead As clsReading
-                    Dim ThisDate As Double
+                    Dim ThisLevel As Double
                     ' Rows with any other field count, such as blank lines, are skipped. Rows that
                     ' throw while parsing are dropped without notice.
                     If ReadingStrings.Count = 3 Then
                         Try
-                            ThisDate = Val(ReadingStrings(2))
-                            ThisRead = New clsReading(ReadingStrings(0), ThisDate, True)
+                            ThisLevel = Val(ReadingStrings(2))
+                            ThisRead = New clsReading(ReadingStrings(0), ThisLevel, True)
                             ThisRead.ReadIntervalTime = ReadingStrings(1)
                             ThisRead.ReadIntervalLevelOfFall = 0
                             Readings.Add(ThisRead)
@@ -556,9 +556,9 @@ Public Class clsCampaignSingle
                     ElseIf ReadingStrings.Count = 8 Then
                         Try
                             ' The reading counts as invalid only when the status column is exactly
-                            ' "NO".
-                            Dim ThisBool As Boolean = ReadingStrings(7).Trim = "5 minutes with no reservoir drop"
-                            ThisRead = New clsReading(ReadingStrings(0), ReadingStrings(2), ThisBool)
+                            ' the timeout status that BuildNewFile writes.
+                            Dim IsTimeout As Boolean = ReadingStrings(7).Trim = "5 minutes with no reservoir drop"
+                            ThisRead = New clsReading(ReadingStrings(0), ReadingStrings(2), IsTimeout)
                             ThisRead.ReadIntervalTime = ReadingStrings(1)
                             ThisRead.ReadIntervalLevelOfFall = ReadingStrings(3)
                             ' The "%" that BuildNewFile appends to R squared is removed before
