@@ -580,11 +580,11 @@ Public Class FormPR16Readings
         ' pressures, and falling-head rows are only added when the pressure is above zero.
         If rows > 2 Then
             For i As Integer = 1 To rows Step 1
-                Dim p As Object = pressureVal(i - 1)
-                Dim lnP As Object = Math.Log(p)
-                Dim xi As Object = elapsedMin(i - 1)
-                Dim xSq As Object = xi * xi
-                Dim pLnP As Object = p * lnP
+                Dim p As Double = pressureVal(i - 1)
+                Dim lnP As Double = Math.Log(p)
+                Dim xi As Double = elapsedMin(i - 1)
+                Dim xSq As Double = xi * xi
+                Dim pLnP As Double = p * lnP
 
                 sum_x += xi
                 sum_p += p

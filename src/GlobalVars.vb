@@ -98,28 +98,28 @@ Public Class GlobalVars
     End Function
     Public Shared Function ConvertKsat(ByVal KsatValue As Double, ByVal UnitLength As Integer, ByVal UnitTime As Integer) As Double
         'this function will convert a ksat value into its base units (inches/min, cm/min, m/day)
-        Dim convertTime As Double = 1
+        Dim convFactor As Double = 1
         ' Scales a per-cm, per-minute value to the chosen units; an unknown index leaves the
         ' factor at 1. Example: 0.5 with mm (1) and hours (2) gives 0.5 × 60 × 10 = 300.
         Select Case UnitTime
             Case 0 ' seconds
-                convertTime = 1 / 60
+                convFactor = 1 / 60
             Case 1 ' minute
             Case 2 'hours
-                convertTime = 60
+                convFactor = 60
             Case 3 'days
-                convertTime = 60 * 24
+                convFactor = 60 * 24
         End Select
         Select Case UnitLength
             Case 0 'inches
-                convertTime = convertTime / 2.54
+                convFactor = convFactor / 2.54
             Case 1 'mm
-                convertTime = convertTime * 10
+                convFactor = convFactor * 10
             Case 2 'cm
             Case 3 'meters
-                convertTime = convertTime / 100
+                convFactor = convFactor / 100
         End Select
-        Return KsatValue * convertTime
+        Return KsatValue * convFactor
     End Function
 
     Public Shared Function GetKsatUnitText(ByVal UnitType As Integer, ByVal UnitIdx As Integer) As String

@@ -899,13 +899,13 @@ Partial Public Class Transducer
                     v = (Pressure - TransAdjPrsrC) / TransAdjPrsrB
                 End If
             Else
-                Dim temp, T1, T2, a2 As Double
+                Dim sqrtDiscriminant, T1, T2, a2 As Double
                 ' If the discriminant is negative, Sqrt returns NaN, v becomes NaN, and the log
                 ' writer prints "---" for it.
-                temp = Math.Sqrt(TransAdjPrsrB * TransAdjPrsrB - 4 * TransAdjPrsrA * (TransAdjPrsrC - Pressure))
+                sqrtDiscriminant = Math.Sqrt(TransAdjPrsrB * TransAdjPrsrB - 4 * TransAdjPrsrA * (TransAdjPrsrC - Pressure))
                 a2 = TransAdjPrsrA * 2
-                T1 = (-TransAdjPrsrB - temp) / a2
-                T2 = (-TransAdjPrsrB + temp) / a2
+                T1 = (-TransAdjPrsrB - sqrtDiscriminant) / a2
+                T2 = (-TransAdjPrsrB + sqrtDiscriminant) / a2
                 ' Of the two quadratic roots, the one nearer the raw reading is kept, on the
                 ' assumption that calibration moves the value only a little.
                 If (Math.Abs(T1 - Pressure) < Math.Abs(T2 - Pressure)) Then
