@@ -426,7 +426,7 @@ Public Class DeviceCommunication
     End Sub
 
     Private Sub WriteEProm(ByVal indx)
-        Dim readBuffer As Byte
+        Dim writeByte As Byte
 
         ' Starting from the last-read image keeps bytes this method does not map, such as 0, 254
         ' and 255, at their device values.
@@ -526,8 +526,8 @@ Public Class DeviceCommunication
         'compare values and only write if different
         For i = 1 To 255
             If EpromBuffer(i) <> currentTransducer.EpromBuffer(i) Then
-                readBuffer = EpromBuffer(i)
-                MCP2210.M_Mcp2210_WriteEEProm(mcpHandle(indx), i, readBuffer)
+                writeByte = EpromBuffer(i)
+                MCP2210.M_Mcp2210_WriteEEProm(mcpHandle(indx), i, writeByte)
                 currentTransducer.EpromBuffer(i) = EpromBuffer(i)
             End If
         Next i
